@@ -1,0 +1,51 @@
+Partial Class ConfigForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LabelIndex54Text As Label
+    Friend WithEvents TextBoxTrilUitschakelvertraging As TextBox
+    Friend WithEvents LabelTrileenheid1 As Label
+    Friend WithEvents LabelTrileenheid2 As Label
+    Friend WithEvents LabelTrileenheid3 As Label
+    Friend WithEvents TextBoxTrilBlokkeertijd As TextBox
+    Friend WithEvents LabelIndex55Text As Label
+    Friend WithEvents LabelTrileenheid4 As Label
+    Friend WithEvents LabelIndex50 As Label
+    Friend WithEvents LabelIndex51 As Label
+    Friend WithEvents LabelIndex52 As Label
+    Friend WithEvents LabelIndex53 As Label
+    Friend WithEvents LabelIndex54 As Label
+    Friend WithEvents CheckBoxPin1 As CheckBox
+    Friend WithEvents TextBoxPin1Uitschakelvertraging As TextBox
+    Friend WithEvents LabelIndex61Text As Label
+    Friend WithEvents Label39 As Label
+    Friend WithEvents LabelIndex55 As Label
+    Friend WithEvents LabelIndex60 As Label
+    Friend WithEvents CheckBoxPin2 As CheckBox
+    Friend WithEvents TextBoxPin2Inschakeldrempel As TextBox
+    Friend WithEvents TextBoxPin2Hys As TextBox
+    Friend WithEvents TextBoxPin2Inschakelvertraging As TextBox
+    Friend WithEvents TextBoxPin2Uitschakelvertraging As TextBox
+    Friend WithEvents LabelIndex71Text As Label
+    Friend WithEvents LabelIndex72Text As Label
+    Friend WithEvents LabelIndex73Text As Label
+    Friend WithEvents LabelIndex74Text As Label
+    Friend WithEvents LabelSetting18Eenheid As Label
+    Friend WithEvents Label47 As Label
+    Friend WithEvents Label48 As Label
+    Friend WithEvents Label49 As Label
+    Friend WithEvents LabelIndex61 As Label
+    Friend WithEvents LabelIndex70 As Label
+    Friend WithEvents LabelIndex71 As Label
+    Friend WithEvents LabelIndex72 As Label
+    Friend WithEvents LabelIndex73 As Label
+    Friend WithEvents LabelIndex27Text1 As Label
+    Friend WithEvents LabelIndex27Text2 As Label
+    Friend WithEvents LabelIndex27Text3 As Label
+    Friend WithEvents TextBoxSensorFilterReduction As TextBox
+    Friend WithEvents LabelSensorFilterReductionEenheid As Label
+    Friend WithEvents LabelIndex52Text As Label
+    Friend WithEvents LabelIndex74 As Label
+    Friend WithEvents GroupBoxSettings As GroupBox
+    Friend WithEvents LabelCelcius2 As Label
+    Friend WithEvents LabelCelcius1 As Label
+End Class
