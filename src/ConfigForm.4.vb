@@ -10,7 +10,7 @@ Partial Public Class ConfigForm
     ''' CheckedChanged at once, and its Else branch re-enables the pin and mode controls. That is
     ''' why the disabling below has to come after the other box is cleared.
     ''' </summary>
-    Private Sub CheckBoxCurrentSource_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxCurrentSource_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxCurrentSource.CheckedChanged
         If IgnoreChange Then Exit Sub
 
         If CheckBoxCurrentSource.Checked = True Then 'only TS version
@@ -94,7 +94,7 @@ Partial Public Class ConfigForm
     ''' With the BMS option on, pin 2 becomes an input. Pin 2 is unchecked in both branches, so
     ''' toggling this option always drops the pin 2 output setting.
     ''' </summary>
-    Private Sub CheckBoxVictronBMS_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxVictronBMS_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxVictronBMS.CheckedChanged
         If IgnoreChange Then Exit Sub
         If CheckBoxVictronBMS.Checked = True Then
             CheckBoxPin2.Enabled = False
@@ -140,7 +140,7 @@ Partial Public Class ConfigForm
     ''' This timer fires once. It returns the maximum-current box to the colours of the
     ''' input-current box, ending the highlight.
     ''' </summary>
-    Private Sub TimerImax_Tick(sender As Object, e As EventArgs)
+    Private Sub TimerImax_Tick(sender As Object, e As EventArgs) Handles TimerImax.Tick
         TimerImax.Enabled = False
         TimerImax.Stop()
         TextBoxMaxStroom.ForeColor = TextBoxMaxInStroom.ForeColor
@@ -150,7 +150,7 @@ Partial Public Class ConfigForm
     ''' <summary>
     ''' This only raises the request flag; nothing else is done in this handler.
     ''' </summary>
-    Private Sub OptionsToolStripButton_Click(sender As Object, e As EventArgs)
+    Private Sub OptionsToolStripButton_Click(sender As Object, e As EventArgs) Handles OptionsToolStripButton.Click
         RequestOptions = True
     End Sub
 
@@ -219,163 +219,232 @@ Partial Public Class ConfigForm
         Loop Until TimDelayTimeOut
     End Sub
 
+    ''' <summary>
+    ''' Sends Message to the converter, each character as one byte, and waits up to TimeOut ms,
+    ''' keeping the window responsive, until ReplyLength bytes have come. Returns True with the
+    ''' reply in Recbuf(0 to ReplyLength - 1). The port is opened here when it is closed.
+    ''' </summary>
+    Public Function CommS(ReplyLength As Integer, Adres As Integer, TimeOut As Integer, Message As String) As Boolean
+        ' Adres names the processor that answers (1: "ts" firmware, 0: older firmware); the
+        ' replies carry no address, so only their length is checked.
+        Dim Reply(ReplyLength) As Byte
+        Dim Count As Integer = 0
+        Try
+            If SerPort.IsOpen = False Then
+                SerPort.PortName = "COM" & ComPoort
+                SerPort.BaudRate = BaudRateValue
+                SerPort.Open()
+            End If
+            Dim Bytes(Message.Length - 1) As Byte
+            For i As Integer = 0 To Message.Length - 1
+                Bytes(i) = AscW(Message(i)) And 255
+            Next
+            Ontvangst = False
+            SerPort.Write(Bytes, 0, Bytes.Length)
+        Catch ex As Exception
+            Try
+                If SerPort.IsOpen Then SerPort.Close()
+            Catch
+            End Try
+            If SkipTimeoutMessage = False Then MsgBox("COM" & ComPoort & " could not be used: " & ex.Message, MsgBoxStyle.Exclamation)
+            Return False
+        End Try
+        RecTimeOut = False
+        TimRecTimeout.Interval = TimeOut
+        TimRecTimeout.Enabled = True
+        Do
+            Application.DoEvents()
+            ' Mono raises no DataReceived on Linux: the waiting bytes are handed to the handler here.
+            If MonoRuntime And Ontvangst = False Then
+                Try
+                    If SerPort.IsOpen AndAlso SerPort.BytesToRead > 0 Then SerPort_DataReceived(SerPort, DataArgs)
+                Catch
+                End Try
+            End If
+            If Ontvangst Then
+                Ontvangst = False
+                For i As Integer = 0 To RecCount - 1
+                    If Count <= ReplyLength Then Reply(Count) = Recbuf(i)
+                    Count += 1
+                Next
+            End If
+        Loop Until Count >= ReplyLength Or RecTimeOut Or ApplicationIsClosing
+        TimRecTimeout.Enabled = False
+        If Count < ReplyLength Then
+            If SkipTimeoutMessage = False And ApplicationIsClosing = False Then MsgBox("No answer from the converter (timeout).", MsgBoxStyle.Exclamation)
+            Return False
+        End If
+        Array.Copy(Reply, Recbuf, ReplyLength)
+        Return True
+    End Function
+
+    Private RecTimeOut As Boolean = False
+    Private ReadOnly MonoRuntime As Boolean = Type.GetType("Mono.Runtime") IsNot Nothing
+    Private ReadOnly DataArgs As SerialDataReceivedEventArgs = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs),
+        Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Object() {SerialData.Chars}, Nothing)
+
+    Private Sub TimRecTimeout_Tick(sender As Object, e As EventArgs) Handles TimRecTimeout.Tick
+        TimRecTimeout.Enabled = False
+        RecTimeOut = True
+    End Sub
+
 
 
     'Help for config tab
-    Private Sub LabelIndex1_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex1_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex1.MouseHover
         ' The number label, caption and input of a setting share one HelpText index, so hovering
         ' any of them shows the same help.
         TextBoxHelp.Text = HelpText(1)
     End Sub
 
-    Private Sub LabelIndex1Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex1Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex1Text.MouseHover
         TextBoxHelp.Text = HelpText(1)
     End Sub
 
-    Private Sub LabelSpanningIN_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelSpanningIN_MouseHover(sender As Object, e As EventArgs) Handles LabelSpanningIN.MouseHover
         TextBoxHelp.Text = HelpText(1)
     End Sub
 
 
-    Private Sub LabelIndex2_Click(sender As Object, e As EventArgs)
+    Private Sub LabelIndex2_Click(sender As Object, e As EventArgs) Handles LabelIndex2.Click
 
     End Sub
 
-    Private Sub LabelIndex3_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex3_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex3.MouseHover
         TextBoxHelp.Text = HelpText(3)
     End Sub
 
-    Private Sub LabelIndex3Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex3Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex3Text.MouseHover
         TextBoxHelp.Text = HelpText(3)
     End Sub
 
-    Private Sub LabelSpanningUIT_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelSpanningUIT_MouseHover(sender As Object, e As EventArgs) Handles LabelSpanningUIT.MouseHover
         TextBoxHelp.Text = HelpText(3)
     End Sub
 
-    Private Sub LabelIndex4_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex4_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex4.MouseHover
         TextBoxHelp.Text = HelpText(4)
     End Sub
 
-    Private Sub LabelIndex4Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex4Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex4Text.MouseHover
         TextBoxHelp.Text = HelpText(4)
     End Sub
 
-    Private Sub LabelIuit_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIuit_MouseHover(sender As Object, e As EventArgs) Handles LabelIuit.MouseHover
 
         TextBoxHelp.Text = HelpText(4)
         ' MouseIoutActive is set only here and is not cleared by the leave handler below.
         MouseIoutActive = True
     End Sub
-    Private Sub LabelIuit_MouseLeave(sender As Object, e As EventArgs)
+    Private Sub LabelIuit_MouseLeave(sender As Object, e As EventArgs) Handles LabelIuit.MouseLeave
 
     End Sub
 
-    Private Sub LabelIndex5_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex5_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex5.MouseHover
         TextBoxHelp.Text = HelpText(5)
     End Sub
 
-    Private Sub LabelIndex5Text1_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex5Text1_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex5Text1.MouseHover
         TextBoxHelp.Text = HelpText(5)
     End Sub
 
-    Private Sub LabelIndex5Text2_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex5Text2_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex5Text2.MouseHover
         TextBoxHelp.Text = HelpText(5)
     End Sub
 
-    Private Sub LabelIndex5Text3_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex5Text3_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex5Text3.MouseHover
         TextBoxHelp.Text = HelpText(5)
     End Sub
 
-    Private Sub LabelTemperatuur_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelTemperatuur_MouseHover(sender As Object, e As EventArgs) Handles LabelTemperatuur.MouseHover
         TextBoxHelp.Text = HelpText(5)
     End Sub
 
-    Private Sub LabelTemperatuur2_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelTemperatuur2_MouseHover(sender As Object, e As EventArgs) Handles LabelTemperatuur2.MouseHover
         TextBoxHelp.Text = HelpText(5)
     End Sub
 
-    Private Sub LabelTemperatuur3_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelTemperatuur3_MouseHover(sender As Object, e As EventArgs) Handles LabelTemperatuur3.MouseHover
         TextBoxHelp.Text = HelpText(5)
     End Sub
 
-    Private Sub LabelIndex6_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex6_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex6.MouseHover
         TextBoxHelp.Text = HelpText(6)
     End Sub
 
-    Private Sub LabelIndex6Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex6Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex6Text.MouseHover
         TextBoxHelp.Text = HelpText(6)
     End Sub
 
-    Private Sub LabelInschakelvertraging_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelInschakelvertraging_MouseHover(sender As Object, e As EventArgs) Handles LabelInschakelvertraging.MouseHover
         TextBoxHelp.Text = HelpText(6)
     End Sub
 
-    Private Sub LabelIndex7_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex7_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex7.MouseHover
         TextBoxHelp.Text = HelpText(7)
     End Sub
 
-    Private Sub LabelIndex7Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex7Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex7Text.MouseHover
         TextBoxHelp.Text = HelpText(7)
     End Sub
 
-    Private Sub LabelPin2BlockActive_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelPin2BlockActive_MouseHover(sender As Object, e As EventArgs) Handles LabelPin2BlockActive.MouseHover
         TextBoxHelp.Text = HelpText(7)
     End Sub
 
-    Private Sub LabelIndex8_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex8_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex8.MouseHover
         TextBoxHelp.Text = HelpText(8)
     End Sub
 
-    Private Sub LabelIndex8Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex8Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex8Text.MouseHover
         TextBoxHelp.Text = HelpText(8)
     End Sub
 
-    Private Sub LabelUitschakelvertraging_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelUitschakelvertraging_MouseHover(sender As Object, e As EventArgs) Handles LabelUitschakelvertraging.MouseHover
         TextBoxHelp.Text = HelpText(8)
     End Sub
 
-    Private Sub LabelIndex9_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex9_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex9.MouseHover
         TextBoxHelp.Text = HelpText(9)
     End Sub
 
-    Private Sub LabelIndex9Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex9Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex9Text.MouseHover
         TextBoxHelp.Text = HelpText(9)
     End Sub
 
-    Private Sub LabelBlokkeer_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelBlokkeer_MouseHover(sender As Object, e As EventArgs) Handles LabelBlokkeer.MouseHover
         TextBoxHelp.Text = HelpText(9)
     End Sub
 
-    Private Sub LabelIndex20_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex20_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex20.MouseHover
         TextBoxHelp.Text = HelpText(20)
     End Sub
 
-    Private Sub LabelIndex20Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex20Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex20Text.MouseHover
         TextBoxHelp.Text = HelpText(20)
     End Sub
 
-    Private Sub TextBoxVoutSet_MouseHover(sender As Object, e As EventArgs)
+    Private Sub TextBoxVoutSet_MouseHover(sender As Object, e As EventArgs) Handles TextBoxVoutSet.MouseHover
         TextBoxHelp.Text = HelpText(20)
     End Sub
 
-    Private Sub LabelIndex21_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex21_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex21.MouseHover
         TextBoxHelp.Text = HelpText(21)
     End Sub
 
-    Private Sub LabelIndex21Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex21Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex21Text.MouseHover
         TextBoxHelp.Text = HelpText(21)
     End Sub
 
-    Private Sub TextBoxMaxInStroom_MouseHover(sender As Object, e As EventArgs)
+    Private Sub TextBoxMaxInStroom_MouseHover(sender As Object, e As EventArgs) Handles TextBoxMaxInStroom.MouseHover
         TextBoxHelp.Text = HelpText(21)
     End Sub
 
-    Private Sub LabelIndex22_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex22_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex22.MouseHover
         TextBoxHelp.Text = HelpText(22)
     End Sub
 
-    Private Sub LabelIndex22Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex22Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex22Text.MouseHover
         TextBoxHelp.Text = HelpText(22)
     End Sub
 
@@ -387,63 +456,63 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(22)
     End Sub
 
-    Private Sub LabelIndex23_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex23_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex23.MouseHover
         TextBoxHelp.Text = HelpText(23)
     End Sub
 
-    Private Sub LabelIndex23Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex23Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex23Text.MouseHover
         TextBoxHelp.Text = HelpText(23)
     End Sub
 
-    Private Sub TextBoxMaxTemp_MouseHover(sender As Object, e As EventArgs)
+    Private Sub TextBoxMaxTemp_MouseHover(sender As Object, e As EventArgs) Handles TextBoxMaxTemp.MouseHover
         TextBoxHelp.Text = HelpText(23)
     End Sub
 
     ''' <summary>
     ''' This only raises the save request flag; no file is written here.
     ''' </summary>
-    Private Sub SaveToolStripButton_Click(sender As Object, e As EventArgs)
+    Private Sub SaveToolStripButton_Click(sender As Object, e As EventArgs) Handles SaveToolStripButton.Click
         RequestSaveConfiguration = True
     End Sub
 
-    Private Sub LabelIndex24_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex24_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex24.MouseHover
         TextBoxHelp.Text = HelpText(24)
     End Sub
 
-    Private Sub LabelIndex24Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex24Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex24Text.MouseHover
         TextBoxHelp.Text = HelpText(24)
     End Sub
 
-    Private Sub TextBoxOnderspanning_MouseHover(sender As Object, e As EventArgs)
+    Private Sub TextBoxOnderspanning_MouseHover(sender As Object, e As EventArgs) Handles TextBoxOnderspanning.MouseHover
         TextBoxHelp.Text = HelpText(24)
     End Sub
 
 
-    Private Sub LabelIndex25_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex25_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex25.MouseHover
         TextBoxHelp.Text = HelpText(25)
     End Sub
 
-    Private Sub LabelIndex25Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex25Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex25Text.MouseHover
         TextBoxHelp.Text = HelpText(25)
     End Sub
 
-    Private Sub TextBoxHyst_MouseHover(sender As Object, e As EventArgs)
+    Private Sub TextBoxHyst_MouseHover(sender As Object, e As EventArgs) Handles TextBoxHyst.MouseHover
         TextBoxHelp.Text = HelpText(25)
     End Sub
 
 
-    Private Sub LabelIndex26_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex26_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex26.MouseHover
         TextBoxHelp.Text = HelpText(26)
     End Sub
 
-    Private Sub LabelIndex26Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex26Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex26Text.MouseHover
         TextBoxHelp.Text = HelpText(26)
     End Sub
 
-    Private Sub TextBoxPowerSaveTime_MouseHover(sender As Object, e As EventArgs)
+    Private Sub TextBoxPowerSaveTime_MouseHover(sender As Object, e As EventArgs) Handles TextBoxPowerSaveTime.MouseHover
         TextBoxHelp.Text = HelpText(26)
     End Sub
-    Private Sub LabelIndex27_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex27_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex27.MouseHover
         TextBoxHelp.Text = HelpText(27)
     End Sub
 
@@ -459,11 +528,11 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(27)
     End Sub
 
-    Private Sub LabelGroen_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelGroen_MouseHover(sender As Object, e As EventArgs) Handles LabelGroen.MouseHover
         TextBoxHelp.Text = HelpText(27)
     End Sub
 
-    Private Sub LabelGeel_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelGeel_MouseHover(sender As Object, e As EventArgs) Handles LabelGeel.MouseHover
         TextBoxHelp.Text = HelpText(27)
     End Sub
 
@@ -471,68 +540,68 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(27)
     End Sub
 
-    Private Sub LabelRood_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelRood_MouseHover(sender As Object, e As EventArgs) Handles LabelRood.MouseHover
         TextBoxHelp.Text = HelpText(27)
     End Sub
 
-    Private Sub TextBoxLEDGroen_MouseHover(sender As Object, e As EventArgs)
+    Private Sub TextBoxLEDGroen_MouseHover(sender As Object, e As EventArgs) Handles TextBoxLEDGroen.MouseHover
         TextBoxHelp.Text = HelpText(27)
     End Sub
 
-    Private Sub TextBoxLEDGeel_MouseHover(sender As Object, e As EventArgs)
+    Private Sub TextBoxLEDGeel_MouseHover(sender As Object, e As EventArgs) Handles TextBoxLEDGeel.MouseHover
         TextBoxHelp.Text = HelpText(27)
     End Sub
 
-    Private Sub LabelIndex28_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex28_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex28.MouseHover
         TextBoxHelp.Text = HelpText(28)
     End Sub
 
-    Private Sub LabelIndex28Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex28Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex28Text.MouseHover
         TextBoxHelp.Text = HelpText(28)
     End Sub
 
-    Private Sub TextBoxCurrentthr_MouseHover(sender As Object, e As EventArgs)
+    Private Sub TextBoxCurrentthr_MouseHover(sender As Object, e As EventArgs) Handles TextBoxCurrentthr.MouseHover
         TextBoxHelp.Text = HelpText(28)
     End Sub
 
-    Private Sub LabelIndex29_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex29_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex29.MouseHover
         TextBoxHelp.Text = HelpText(29)
     End Sub
 
-    Private Sub CheckBoxVictronBMS_MouseHover(sender As Object, e As EventArgs)
+    Private Sub CheckBoxVictronBMS_MouseHover(sender As Object, e As EventArgs) Handles CheckBoxVictronBMS.MouseHover
         TextBoxHelp.Text = HelpText(29)
     End Sub
 
-    Private Sub LabelIndex40_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex40_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex40.MouseHover
         TextBoxHelp.Text = HelpText(40)
     End Sub
 
 
-    Private Sub RadioButtonConverterNormalMode_MouseHover(sender As Object, e As EventArgs)
+    Private Sub RadioButtonConverterNormalMode_MouseHover(sender As Object, e As EventArgs) Handles RadioButtonConverterNormalMode.MouseHover
         TextBoxHelp.Text = HelpText(40)
     End Sub
 
-    Private Sub LabelIndex41_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex41_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex41.MouseHover
         TextBoxHelp.Text = HelpText(41)
     End Sub
 
-    Private Sub RadioButtonConverterDualModeMaster_MouseHover(sender As Object, e As EventArgs)
+    Private Sub RadioButtonConverterDualModeMaster_MouseHover(sender As Object, e As EventArgs) Handles RadioButtonConverterDualModeMaster.MouseHover
         TextBoxHelp.Text = HelpText(41)
     End Sub
 
-    Private Sub LabelIndex42_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex42_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex42.MouseHover
         TextBoxHelp.Text = HelpText(42)
     End Sub
 
-    Private Sub RadioButtonConverterDualModeSlave_MouseHover(sender As Object, e As EventArgs)
+    Private Sub RadioButtonConverterDualModeSlave_MouseHover(sender As Object, e As EventArgs) Handles RadioButtonConverterDualModeSlave.MouseHover
         TextBoxHelp.Text = HelpText(42)
     End Sub
 
-    Private Sub LabelIndex43_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex43_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex43.MouseHover
         TextBoxHelp.Text = HelpText(43)
     End Sub
 
-    Private Sub CheckBoxCurrentSource_MouseHover(sender As Object, e As EventArgs)
+    Private Sub CheckBoxCurrentSource_MouseHover(sender As Object, e As EventArgs) Handles CheckBoxCurrentSource.MouseHover
         TextBoxHelp.Text = HelpText(43)
     End Sub
 
@@ -546,11 +615,11 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(50)
     End Sub
 
-    Private Sub RadioButtonAANUITInput_MouseHover(sender As Object, e As EventArgs)
+    Private Sub RadioButtonAANUITInput_MouseHover(sender As Object, e As EventArgs) Handles RadioButtonAANUITInput.MouseHover
         TextBoxHelp.Text = HelpText(50)
     End Sub
 
-    Private Sub RadioButtonAANUITTril_MouseHover(sender As Object, e As EventArgs)
+    Private Sub RadioButtonAANUITTril_MouseHover(sender As Object, e As EventArgs) Handles RadioButtonAANUITTril.MouseHover
         TextBoxHelp.Text = HelpText(50)
     End Sub
 
@@ -558,11 +627,11 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(51)
     End Sub
 
-    Private Sub LabelIndex51Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex51Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex51Text.MouseHover
         TextBoxHelp.Text = HelpText(51)
     End Sub
 
-    Private Sub TextBoxTrilSens_MouseHover(sender As Object, e As EventArgs)
+    Private Sub TextBoxTrilSens_MouseHover(sender As Object, e As EventArgs) Handles TextBoxTrilSens.MouseHover
         TextBoxHelp.Text = HelpText(51)
     End Sub
     Private Sub LabelIndex52_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex52.MouseHover
@@ -580,11 +649,11 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(53)
     End Sub
 
-    Private Sub LabelIndex53Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex53Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex53Text.MouseHover
         TextBoxHelp.Text = HelpText(53)
     End Sub
 
-    Private Sub TextBoxTrilInschakelvertraging_MouseHover(sender As Object, e As EventArgs)
+    Private Sub TextBoxTrilInschakelvertraging_MouseHover(sender As Object, e As EventArgs) Handles TextBoxTrilInschakelvertraging.MouseHover
         TextBoxHelp.Text = HelpText(53)
     End Sub
     Private Sub LabelIndex54_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex54.MouseHover
@@ -624,11 +693,11 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(57)
     End Sub
 
-    Private Sub LabelIndex58_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex58_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex58.MouseHover
         TextBoxHelp.Text = HelpText(58)
     End Sub
 
-    Private Sub LabelIndex58Text_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex58Text_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex58Text.MouseHover
         TextBoxHelp.Text = HelpText(58)
     End Sub
 
@@ -636,7 +705,7 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(58)
     End Sub
 
-    Private Sub LabelOnOffInputeenheid2_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelOnOffInputeenheid2_MouseHover(sender As Object, e As EventArgs) Handles LabelOnOffInputeenheid2.MouseHover
         TextBoxHelp.Text = HelpText(58)
     End Sub
 
@@ -704,7 +773,7 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(73)
     End Sub
 
-    Private Sub ToolStripStatusConverterType_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripStatusConverterType_Click(sender As Object, e As EventArgs) Handles ToolStripStatusConverterType.Click
 
     End Sub
 
@@ -720,11 +789,11 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(74)
     End Sub
 
-    Private Sub LabelIndex75_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex75_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex75.MouseHover
         TextBoxHelp.Text = HelpText(75)
     End Sub
 
-    Private Sub CheckBoxPin2Invert_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxPin2Invert_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxPin2Invert.CheckedChanged
         If IgnoreChange Then Exit Sub
         If DemoMode = False Then
             ButtonSendSettings.Enabled = True
@@ -732,30 +801,30 @@ Partial Public Class ConfigForm
         End If
     End Sub
 
-    Private Sub CheckBoxPin2Invert_MouseHover(sender As Object, e As EventArgs)
+    Private Sub CheckBoxPin2Invert_MouseHover(sender As Object, e As EventArgs) Handles CheckBoxPin2Invert.MouseHover
         TextBoxHelp.Text = HelpText(75)
     End Sub
 
-    Private Sub LabelIndex80_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex80_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex80.MouseHover
         TextBoxHelp.Text = HelpText(80)
     End Sub
 
-    Private Sub LabelIuit_Click(sender As Object, e As EventArgs)
+    Private Sub LabelIuit_Click(sender As Object, e As EventArgs) Handles LabelIuit.Click
 
     End Sub
 
-    Private Sub ToolStripStatusConverterType_MouseHover(sender As Object, e As EventArgs)
+    Private Sub ToolStripStatusConverterType_MouseHover(sender As Object, e As EventArgs) Handles ToolStripStatusConverterType.MouseHover
         TextBoxHelp.Text = HelpText(91)
     End Sub
 
     ''' <summary>
     ''' This only raises the flag; demo mode is not left inside this handler.
     ''' </summary>
-    Private Sub ButtonExitDemoMode_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonExitDemoMode_Click(sender As Object, e As EventArgs) Handles ButtonExitDemoMode.Click
         ExitDemoMode = True
     End Sub
 
-    Private Sub CheckBoxTProtect_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxTProtect_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxTProtect.CheckedChanged
         ' The panel follows the box before the IgnoreChange check, so it also matches the box when
         ' settings are loaded into the form.
         If CheckBoxTProtect.Checked = True Then PanelTProtect.Enabled = True Else PanelTProtect.Enabled = False
@@ -774,7 +843,7 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(80)
     End Sub
 
-    Private Sub CheckBoxNoise_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBoxNoise_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxNoise.CheckedChanged
         If IgnoreChange Then Exit Sub
         If DemoMode = False Then
             ButtonSendSettings.Enabled = True
@@ -782,15 +851,15 @@ Partial Public Class ConfigForm
         End If
     End Sub
 
-    Private Sub CheckBoxNoise_MouseHover(sender As Object, e As EventArgs)
+    Private Sub CheckBoxNoise_MouseHover(sender As Object, e As EventArgs) Handles CheckBoxNoise.MouseHover
         TextBoxHelp.Text = HelpText(30)
     End Sub
 
-    Private Sub CheckBoxPIN1Powerdown_MouseHover(sender As Object, e As EventArgs)
+    Private Sub CheckBoxPIN1Powerdown_MouseHover(sender As Object, e As EventArgs) Handles CheckBoxPIN1Powerdown.MouseHover
         TextBoxHelp.Text = HelpText(56)
     End Sub
 
-    Private Sub LabelIndex56_MouseHover(sender As Object, e As EventArgs)
+    Private Sub LabelIndex56_MouseHover(sender As Object, e As EventArgs) Handles LabelIndex56.MouseHover
         TextBoxHelp.Text = HelpText(56)
     End Sub
 
@@ -917,16 +986,110 @@ Partial Public Class ConfigForm
         End If
     End Sub
 
-    Private Sub ButtonReset_MouseHover(sender As Object, e As EventArgs)
+    Private Sub ButtonReset_MouseHover(sender As Object, e As EventArgs) Handles ButtonReset.MouseHover
         TextBoxHelp.Text = HelpText(92)
     End Sub
 
-    Private Sub ButtonRefresh_MouseHover(sender As Object, e As EventArgs)
+    Private Sub ButtonRefresh_MouseHover(sender As Object, e As EventArgs) Handles ButtonRefresh.MouseHover
         TextBoxHelp.Text = HelpText(93)
     End Sub
 
-    Private Sub ButtonSendSettings_MouseHover(sender As Object, e As EventArgs)
+    Private Sub ButtonSendSettings_MouseHover(sender As Object, e As EventArgs) Handles ButtonSendSettings.MouseHover
         TextBoxHelp.Text = HelpText(94)
+    End Sub
+
+    ''' <summary>
+    ''' Fires once, 500 ms after Load or after demo mode is left, and runs the monitor loop.
+    ''' </summary>
+    Private Sub TimerAppStart_Tick(sender As Object, e As EventArgs) Handles TimerAppStart.Tick
+        TimerAppStart.Enabled = False
+        TimerAppStart.Stop()
+        monitor()
+    End Sub
+
+    Private Sub TimerStatus_Tick(sender As Object, e As EventArgs) Handles TimerStatus.Tick
+        TimerStatus.Enabled = False
+        TimerStatusFlag = True
+    End Sub
+
+    Private Sub TimDelay_Tick(sender As Object, e As EventArgs) Handles TimDelay.Tick
+        TimDelay.Enabled = False
+        TimDelayTimeOut = True
+    End Sub
+
+    Private Sub ButtonSendSettings_Click(sender As Object, e As EventArgs) Handles ButtonSendSettings.Click
+        RequestSendSettings = True
+    End Sub
+
+    Private Sub ButtonRefresh_Click(sender As Object, e As EventArgs) Handles ButtonRefresh.Click
+        RequestRefresh = True
+    End Sub
+
+    Private Sub ButtonReset_Click(sender As Object, e As EventArgs) Handles ButtonReset.Click
+        ConverterReset = True
+    End Sub
+
+    Private Sub OpenToolStripButton_Click(sender As Object, e As EventArgs) Handles OpenToolStripButton.Click
+        RequestOpenSelection = True
+    End Sub
+
+    Private Sub ButtonMaxOutCurrentSet_Click(sender As Object, e As EventArgs) Handles ButtonMaxOutCurrentSet.Click
+        RequestMaxOutCurrentSet = True
+    End Sub
+
+    Private Sub ToolStripStatusSoftwareversie_Click(sender As Object, e As EventArgs) Handles ToolStripStatusSoftwareversie.Click
+        RequestFirmwareUpdate = True
+    End Sub
+
+    Private Sub ToolStripStatusSoftwareversie_MouseHover(sender As Object, e As EventArgs) Handles ToolStripStatusSoftwareversie.MouseHover
+        TextBoxHelp.Text = HelpText(90)
+    End Sub
+
+    ''' <summary>
+    ''' A setting changed by the user: the settings are no longer those in the converter.
+    ''' </summary>
+    Private Sub Setting_Changed(sender As Object, e As EventArgs) Handles TextBoxMaxInStroom.TextChanged, TextBoxMaxStroom.TextChanged,
+        TextBoxMaxTemp.TextChanged, TextBoxOnderspanning.TextChanged, TextBoxHyst.TextChanged, TextBoxPowerSaveTime.TextChanged,
+        TextBoxLEDGroen.TextChanged, TextBoxLEDGeel.TextChanged, TextBoxCurrentthr.TextChanged, TextBoxTrilSens.TextChanged,
+        TextBoxSensorFilterReduction.TextChanged, TextBoxTrilInschakelvertraging.TextChanged, TextBoxTrilUitschakelvertraging.TextChanged,
+        TextBoxTrilBlokkeertijd.TextChanged, TextBoxPin1Uitschakelvertraging.TextChanged, TextBoxPin2Inschakeldrempel.TextChanged,
+        TextBoxPin2Hys.TextChanged, TextBoxOnOffInputVoltage.TextChanged, TextBoxOnOffInputHys.TextChanged,
+        CheckBoxIndicatorFlash.CheckedChanged, CheckBoxPIN1Powerdown.CheckedChanged, RadioButtonAANUITTril.CheckedChanged,
+        RadioButtonAANUITInput.CheckedChanged, RadioButtonConverterNormalMode.CheckedChanged, RadioButtonConverterDualModeMaster.CheckedChanged
+        If IgnoreChange Then Exit Sub
+        If DemoMode = False Then
+            ButtonSendSettings.Enabled = True
+            ButtonRefresh.Enabled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The current threshold row belongs to dual mode slave, so it follows the mode also while
+    ''' settings are loaded.
+    ''' </summary>
+    Private Sub RadioButtonConverterDualModeSlave_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButtonConverterDualModeSlave.CheckedChanged
+        LabelIndex28Text.Visible = RadioButtonConverterDualModeSlave.Checked
+        TextBoxCurrentthr.Visible = RadioButtonConverterDualModeSlave.Checked
+        LabelCurrentthrEenheid.Visible = RadioButtonConverterDualModeSlave.Checked
+        Setting_Changed(sender, e)
+    End Sub
+
+    Private Sub CheckBoxOnOffInputVoltage_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBoxOnOffInputVoltage.CheckedChanged
+        TextBoxOnOffInputVoltage.Enabled = CheckBoxOnOffInputVoltage.Checked
+        TextBoxOnOffInputHys.Enabled = CheckBoxOnOffInputVoltage.Checked
+        Setting_Changed(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' An output voltage typed by the user starts the warning blink (TimerWarning_Tick).
+    ''' </summary>
+    Private Sub TextBoxVoutSet_TextChanged(sender As Object, e As EventArgs) Handles TextBoxVoutSet.TextChanged
+        If IgnoreChange Then Exit Sub
+        LabelWarningActive = True
+        LabelWarningFlashNum = 3
+        LabelWarningVout.Visible = True
+        TimerWarning.Enabled = True
+        Setting_Changed(sender, e)
     End Sub
 
 End Class
