@@ -1,0 +1,26 @@
+Public Class StartTests
+    <Fact>
+    Public Sub FirstStartOpensConnectDialog_DemoFillsDefaults_ExitReturnsToConnect_CloseEndsProgram()
+        OnUi(Sub()
+                 Dim Dialogs As Integer = 0, Vout As String = "", Help As String = ""
+                 [When](Function() Shown(Of connect)() IsNot Nothing, Sub()
+                                                                          Dialogs += 1
+                                                                          Shown(Of connect)().ButtonDemo.PerformClick()
+                                                                      End Sub)
+                 [When](Function() main.ButtonExitDemoMode.Visible, Sub()
+                                                                        Vout = main.TextBoxVoutSet.Text
+                                                                        Help = main.HelpText(20)
+                                                                        main.ButtonExitDemoMode.PerformClick()
+                                                                    End Sub)
+                 [When](Function() Shown(Of connect)() IsNot Nothing, Sub()
+                                                                          Dialogs += 1
+                                                                          Shown(Of connect)().ButtonClose.PerformClick()
+                                                                      End Sub)
+                 Dim Window As ConfigForm = StartMain()
+                 Pump(Function() Window.IsDisposed)
+                 Assert.Equal(2, Dialogs)
+                 Assert.Equal("14.4", Vout)
+                 Assert.StartsWith("Output voltage", Help)
+             End Sub)
+    End Sub
+End Class
