@@ -114,6 +114,13 @@ Friend Module Harness
         Return main
     End Function
 
+    ''' <summary>Loads the main window (buffers, folders, saved options) without its monitor loop.</summary>
+    Public Function LoadMain() As ConfigForm
+        main.Show()
+        main.TimerAppStart.Stop()
+        Return main
+    End Function
+
     ''' <summary>Connects on COM7 through the connect dialog, once it shows.</summary>
     Public Sub ConnectOnCom7()
         [When](Function() Shown(Of connect)() IsNot Nothing, Sub()
