@@ -191,8 +191,9 @@ Partial Public Class ConfigForm
             LastFileName = NamefromPath(OpenFileDialog1.FileName, False)
         End If
         For Each Line As String In Lines
+            If InStr(Line, "=") = 0 Then Continue For
             Dim Found As Control() = Controls.Find(Split(Line, "=")(0), True)
-            If Found.Length = 0 Or InStr(Line, "=") = 0 Then Continue For
+            If Found.Length = 0 Then Continue For
             Dim Value As String = Mid(Line, InStr(Line, "=") + 1)
             If TypeOf Found(0) Is TextBox Then Found(0).Text = Value
             If TypeOf Found(0) Is CheckBox Then CType(Found(0), CheckBox).Checked = (Value = "1")

@@ -36,7 +36,7 @@ Public Class Converter
     Public Firmware As String = "ts2.10"
     Public Serial As String = "16001234"
     Public ImageFile As String
-    Private Link As Stream
+    Private Link, Reply As Stream
     Private Started As Date = Now
     Private LastUpdate As Date = Now
     Private IsOn As Boolean
@@ -99,7 +99,8 @@ Public Class Converter
 
     ''' <summary>Opens the pty and answers the program until the link closes.</summary>
     Public Sub Serve(PtyPath As String)
-        Link = New FileStream(PtyPath, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
+        Link = New FileStream(PtyPath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
+        Reply = New FileStream(PtyPath, FileMode.Open, FileAccess.Write, FileShare.ReadWrite, 1)
         Try
             Do
                 If ReadByte() <> &HFE Then Continue Do
@@ -119,8 +120,8 @@ Public Class Converter
 
     Private Sub Send(ParamArray Bytes As Integer())
         Dim Data As Byte() = Bytes.Select(Function(b) CByte(b And 255)).ToArray()
-        Link.Write(Data, 0, Data.Length)
-        Link.Flush()
+        Reply.Write(Data, 0, Data.Length)
+        Reply.Flush()
     End Sub
 
     Private Sub Answer(Command As Integer)

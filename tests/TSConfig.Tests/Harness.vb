@@ -15,8 +15,11 @@ Friend Module Harness
     Private ReadOnly Work As New BlockingCollection(Of Action)
     Private UiThread As Thread
     Private Driver As Windows.Forms.Timer
+    Private Poster As Control
     Private ReadOnly Steps As New Queue(Of KeyValuePair(Of Func(Of Boolean), Action))
     Private Socat As Process
+    Private Deadline As Date
+    Private TimedOut As Boolean
     Public ReadOnly Messages As New List(Of String)
 
     Public Sub OnUi(Body As Action)
@@ -37,8 +40,10 @@ Friend Module Harness
                              Messages.Clear() : Steps.Clear()
                              ApplicationIsClosing = False : BlockClose = False : Connected = False : SkipTimeoutMessage = False
                              ComPoort = 7 : BaudRateValue = 9600
+                             Deadline = Now.AddSeconds(90) : TimedOut = False
                              Driver = New Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
                              AddHandler Driver.Tick, AddressOf Drive
+                             If Poster Is Nothing Then Poster = New Control : Poster.CreateControl()
                              Body()
                          Catch ex As Exception
                              Failure = ex
@@ -49,6 +54,7 @@ Friend Module Harness
                      End Sub)
             Done.Wait()
         End Using
+        If TimedOut Then Throw New TimeoutException("closed every window after 90 s; steps left: " & Steps.Count & "; messages: " & String.Join(" | ", Messages))
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
@@ -70,13 +76,23 @@ Friend Module Harness
     End Sub
 
     Private Sub Drive(sender As Object, e As EventArgs)
+        If Now > Deadline Then
+            ' A step that never came true leaves the program in a modal loop: every window is closed.
+            TimedOut = True
+            ApplicationIsClosing = True
+            For Each Open As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                Open.Close()
+            Next
+            Exit Sub
+        End If
         For Each Open As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Open.GetType().Name = "MessageBoxForm" AndAlso Open.Visible Then
                 Messages.Add(CStr(Open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Open)))
                 Open.Close()
             End If
         Next
-        If Steps.Count > 0 AndAlso Steps.Peek().Key.Invoke() Then Steps.Dequeue().Value.Invoke()
+        ' A step runs after this tick, so that a dialog it opens lets the ticks go on.
+        If Steps.Count > 0 AndAlso Steps.Peek().Key.Invoke() Then Poster.BeginInvoke(Steps.Dequeue().Value)
     End Sub
 
     ''' <summary>Pumps messages until Condition holds; the program's loops run inside.</summary>
@@ -93,16 +109,26 @@ Friend Module Harness
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
     End Function
 
+    ''' <summary>
+    ''' The dialog with this title once it has shown for a second: Mono's file dialog deadlocks
+    ''' when it is closed while it still draws its file list.
+    ''' </summary>
     Public Function Dialog(Title As String) As Form
-        Return Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible And f.Text = Title)
+        Dim Box As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Visible And f.Text = Title)
+        If Box Is Nothing Then Return Nothing
+        If Not Seen.ContainsKey(Box) Then Seen(Box) = Now
+        If Now < Seen(Box).AddSeconds(1) Then Return Nothing
+        Return Box
     End Function
+    Private ReadOnly Seen As New Dictionary(Of Form, Date)
 
-    ''' <summary>Answers a file dialog of Mono's with a file name.</summary>
+    ''' <summary>Answers a file dialog of Mono's: the file name, then Open or Save.</summary>
     Public Sub Answer(Box As Form, FileName As String)
         Dim All = Function(c As Control) c.Controls.Cast(Of Control)()
         Dim Walk As Func(Of Control, IEnumerable(Of Control)) = Function(c) All(c).Concat(All(c).SelectMany(Function(x) Walk(x)))
-        Walk(Box).OfType(Of ComboBox)().First(Function(c) c.Visible).Text = FileName
-        Box.AcceptButton.PerformClick()
+        Dim Label As Control = Walk(Box).First(Function(c) c.Text = "File name:")
+        Walk(Box).OfType(Of ComboBox)().First(Function(c) c.Top = Label.Top).Text = FileName
+        Walk(Box).OfType(Of Button)().First(Function(b) b.Text = "Open" Or b.Text = "Save").PerformClick()
     End Sub
 
     ''' <summary>
@@ -121,7 +147,16 @@ Friend Module Harness
         Return main
     End Function
 
-    ''' <summary>Connects on COM7 through the connect dialog, once it shows.</summary>
+    ''' <summary>Loads the main window and connects on COM7 through a connect dialog.</summary>
+    Public Sub ConnectNow()
+        LoadMain()
+        Dim Dialog As New connect
+        Dialog.Show()
+        Dialog.TextBoxCOMpoort.Text = "7"
+        Dialog.ButtonConnect.PerformClick()
+    End Sub
+
+    ''' <summary>Connects on COM7 through the connect dialog, once monitor shows it.</summary>
     Public Sub ConnectOnCom7()
         [When](Function() Shown(Of connect)() IsNot Nothing, Sub()
                                                                  Dim Dialog As connect = Shown(Of connect)()
