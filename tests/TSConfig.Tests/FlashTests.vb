@@ -37,11 +37,16 @@ Public Class FlashTests
     End Sub
 
     <Fact>
-    Public Sub ARefusedBlockLeavesFlashPerformedFalse()
+    Public Sub FromTheFirmwareVersion_ARefusedBlockLeavesFlashPerformedFalse()
         OnUi(Sub()
                  Dim Conv As Converter = Link()
+                 Dim Help As String = ""
                  ConnectOnCom7()
-                 [When](Function() main.ButtonReset.Enabled, Sub() main.ToolStripStatusSoftwareversie.PerformClick())
+                 [When](Function() main.ButtonReset.Enabled, Sub()
+                                                                 Hover(main.ToolStripStatusSoftwareversie)
+                                                                 Help = main.TextBoxHelp.Text
+                                                                 main.ToolStripStatusSoftwareversie.PerformClick()
+                                                             End Sub)
                  ProgramWhenShown(FirmwareFile(40000))
                  [When](Function() Messages.Count > 0, Sub()
                                                            Shown(Of flash)().Close()
@@ -49,6 +54,7 @@ Public Class FlashTests
                                                        End Sub)
                  Dim Window As ConfigForm = StartMain()
                  Pump(Function() Window.IsDisposed)
+                 Assert.Equal(Window.HelpText(90), Help)
                  Assert.False(FlashPerformed)
                  Assert.Empty(Conv.Image)
                  Assert.Equal({"Block 513 of 625 was refused by the converter: the firmware is not programmed."}, Messages)

@@ -122,6 +122,12 @@ Friend Module Harness
     End Function
     Private ReadOnly Seen As New Dictionary(Of Form, Date)
 
+    ''' <summary>Hovers the mouse over a control or a status strip item.</summary>
+    Public Sub Hover(Target As Object)
+        Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Target.GetType().GetMethod("OnMouseHover", Flags, Nothing, {GetType(EventArgs)}, Nothing).Invoke(Target, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Answers a file dialog of Mono's: the file name, then Open or Save.</summary>
     Public Sub Answer(Box As Form, FileName As String)
         Dim All = Function(c As Control) c.Controls.Cast(Of Control)()

@@ -1,8 +1,8 @@
 Public Class StartTests
     <Fact>
-    Public Sub FirstStartOpensConnectDialog_DemoFillsDefaults_ExitReturnsToConnect_CloseEndsProgram()
+    Public Sub FirstStartOpensConnectDialog_DemoFillsDefaultsAndHelp_ExitReturnsToConnect_CloseEndsProgram()
         OnUi(Sub()
-                 Dim Dialogs As Integer = 0, Vout As String = "", Help As String = ""
+                 Dim Dialogs As Integer = 0, Vout As String = "", Help As String = "", Hovered As New List(Of String)
                  [When](Function() Shown(Of connect)() IsNot Nothing, Sub()
                                                                           Dialogs += 1
                                                                           Shown(Of connect)().ButtonDemo.PerformClick()
@@ -10,6 +10,8 @@ Public Class StartTests
                  [When](Function() main.ButtonExitDemoMode.Visible, Sub()
                                                                         Vout = main.TextBoxVoutSet.Text
                                                                         Help = main.HelpText(20)
+                                                                        Hover(main.TextBoxTrilSens)
+                                                                        Hovered.Add(main.TextBoxHelp.Text)
                                                                         main.ButtonExitDemoMode.PerformClick()
                                                                     End Sub)
                  [When](Function() Shown(Of connect)() IsNot Nothing, Sub()
@@ -21,6 +23,7 @@ Public Class StartTests
                  Assert.Equal(2, Dialogs)
                  Assert.Equal("14.4", Vout)
                  Assert.StartsWith("Output voltage", Help)
+                 Assert.Equal({Window.HelpText(51)}, Hovered)
              End Sub)
     End Sub
 End Class
