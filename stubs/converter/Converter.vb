@@ -10,8 +10,8 @@
 '   FE d 1F r v      write register r (20h to 7Fh) with v, for d = 1 or 2; reply: the same 5 bytes.
 '   FE "%"           reply FE "%".
 '   FE "9"           restart; reply FE "9", and the live state starts again.
-'   FE D6 v          maximum output current (register "1") = v at once; reply FE D6 v, then a
-'                    5-byte report: v, Vout (2), Iout, T1.
+'   FE D6 v          maximum output current (register "1") = v at once; reply FE D6 v, then,
+'                    200 ms later, a 5-byte report: v, Vout (2), Iout, T1.
 '   FE "I"           identify; reply 24 bytes: type, firmware version and serial number, 8 ASCII
 '                    characters each, padded with spaces. The boot loader answers firmware "boot".
 '   FE "R"           read settings; reply 96 bytes: the register bank, byte i is register 20h + i.
@@ -137,6 +137,7 @@ Public Class Converter
                 Dim Value As Integer = ReadByte()
                 SetRegister("1", Value)
                 Send(&HFE, Command, Value)
+                Threading.Thread.Sleep(200)
                 Dim Values As Byte() = Live()
                 Send(Value, Values(2), Values(3), Values(5), Values(6))
             Case AscW("I") : SendIdentity()

@@ -109,6 +109,7 @@ Public Class SettingsTests
                  Assert.True(Window.CheckBoxPin2.Checked)
                  Assert.False(Window.ButtonSendSettings.Enabled)
                  Assert.Equal(25, Conv.Register("1"))
+                 Assert.Equal({"Monitoring is stopped." & vbCr & vbLf & "The application will be closed."}, Messages)
              End Sub)
     End Sub
 
@@ -129,6 +130,7 @@ Public Class SettingsTests
                  Dim Window As ConfigForm = StartMain()
                  Pump(Function() Window.IsDisposed)
                  Assert.Equal("75", MaxTemp)
+                 Assert.Empty(Messages)
              End Sub)
     End Sub
 
@@ -145,6 +147,7 @@ Public Class SettingsTests
                  Dim Window As ConfigForm = StartMain()
                  Pump(Function() Window.IsDisposed)
                  Assert.Equal("30", Window.TextBoxMaxStroom.Text)
+                 Assert.Empty(Messages)
              End Sub)
     End Sub
 End Class
