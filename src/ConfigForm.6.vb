@@ -164,6 +164,7 @@ Partial Public Class ConfigForm
     ''' <summary>
     ''' Fills the setting boxes with the choice made in openselection (OpenSelect): 1 the 12 V
     ''' defaults, 2 the 24 V defaults, 3 dual mode, 4 a settings file that Save wrote; 0 nothing.
+    ''' Outside demo mode the loaded settings are then ready to be sent.
     ''' </summary>
     Public Sub OpenSelectProcess()
         Dim Lines As New List(Of String)
@@ -190,6 +191,7 @@ Partial Public Class ConfigForm
             SaveSetting(Application.ProductName, "Path", "Settings_Last", PathSettingsFiles_Last)
             LastFileName = NamefromPath(OpenFileDialog1.FileName, False)
         End If
+        IgnoreChange = True
         For Each Line As String In Lines
             If InStr(Line, "=") = 0 Then Continue For
             Dim Found As Control() = Controls.Find(Split(Line, "=")(0), True)
@@ -199,5 +201,10 @@ Partial Public Class ConfigForm
             If TypeOf Found(0) Is CheckBox Then CType(Found(0), CheckBox).Checked = (Value = "1")
             If TypeOf Found(0) Is RadioButton Then CType(Found(0), RadioButton).Checked = (Value = "1")
         Next
+        IgnoreChange = False
+        If DemoMode = False And Lines.Count > 0 Then
+            ButtonSendSettings.Enabled = True
+            ButtonRefresh.Enabled = True
+        End If
     End Sub
 End Class
