@@ -26,7 +26,6 @@
 '                    (out of order, wrong sum, or past the end of the flash).
 '   FE "X"           end; reply FE 06 (FE 15 with no block taken), keep the image and restart
 '                    into the converter program.
-Imports System.IO
 
 Public Class Converter
     Public ReadOnly Registers(95) As Byte

@@ -1,5 +1,3 @@
-Imports ConverterStandIn
-
 Public Class ConnectTests
     Private Shared Function Dialog(Optional Port As String = "7") As connect
         LoadMain()

@@ -1,5 +1,3 @@
-Imports ConverterStandIn
-
 Public Class FlashTests
     Private Shared Function FirmwareFile(Size As Integer) As String
         Dim Bytes(Size - 1) As Byte

@@ -1,8 +1,3 @@
-Imports System.Collections.Concurrent
-Imports System.Reflection
-Imports System.Threading
-Imports ConverterStandIn
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>

@@ -1,5 +1,3 @@
-Imports ConverterStandIn
-
 Public Class SettingsTests
     Private Shared Function Volts(Box As TextBox) As Double
         Return Val(Box.Text)
