@@ -227,7 +227,7 @@ Partial Public Class ConfigForm
     Public Function CommS(ReplyLength As Integer, Adres As Integer, TimeOut As Integer, Message As String) As Boolean
         ' Adres names the processor that answers (1: "ts" firmware, 0: older firmware); the
         ' replies carry no address, so only their length is checked.
-        Dim Reply(ReplyLength) As Byte
+        Dim Reply(ReplyLength - 1) As Byte
         Dim Count As Integer = 0
         Try
             If SerPort.IsOpen = False Then
@@ -264,7 +264,7 @@ Partial Public Class ConfigForm
             If Ontvangst Then
                 Ontvangst = False
                 For i As Integer = 0 To RecCount - 1
-                    If Count <= ReplyLength Then Reply(Count) = Recbuf(i)
+                    If Count < ReplyLength Then Reply(Count) = Recbuf(i)
                     Count += 1
                 Next
             End If
