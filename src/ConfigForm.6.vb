@@ -15,7 +15,8 @@ Partial Public Class ConfigForm
         Dim Word = Function(High As String, Low As String) Reg(High) * 256 + Reg(Low)
         Dim Volts = Function(Code As Double) Format(Code * 2.048 / 65.1264, "0.0#")
         Dim Signed = Function(Name As String) If(Reg(Name) > 127, Reg(Name) - 256, Reg(Name))
-        Dim Family As Boolean = ConverterType = "TS1600" Or ConverterType = "TS800C2" Or ConverterType = "TS4002" Or ConverterType = "TS100"
+        Dim NoInputCurrent As Boolean = ConverterType = "TS1600" Or ConverterType = "TS800C2" Or ConverterType = "TS4002"
+        Dim Family As Boolean = NoInputCurrent Or ConverterType = "TS100"
         Dim TS As Boolean = Mid(softwareversie, 1, 2) = "ts"
         IgnoreChange = True
         OnOffInputVoltageEnabled = TS
@@ -81,23 +82,14 @@ Partial Public Class ConfigForm
             Box.Enabled = TS
         Next
         ButtonMaxOutCurrentSet.Visible = TS
-        TextBoxMaxInStroom.Enabled = Not Family
+        TextBoxMaxInStroom.Enabled = Not NoInputCurrent
         For Each Row As Control In {LabelIndex2, LabelIndex2Text, LabelIin, Label6}
-            Row.Visible = Not Family
+            Row.Visible = Not NoInputCurrent
         Next
         For Each Row As Control In {LabelIndex5Text2, LabelTemperatuur2, LabelCelcius1, LabelIndex5Text3, LabelTemperatuur3, LabelCelcius2}
             Row.Visible = Family
         Next
-        For Each Row As Control In {LabelIndex5Text4, LabelTemperatuur4, LabelCelcius4}
-            Row.Visible = CheckBoxTProtect.Checked
-        Next
-        For Each Row As Control In {LabelIndex7, LabelIndex7Text, LabelPin2BlockActive}
-            Row.Visible = CheckBoxVictronBMS.Checked
-        Next
-        CheckBoxPin2.Enabled = Not CheckBoxVictronBMS.Checked
-        If CheckBoxVictronBMS.Checked Then CheckBoxPin2.Text = "Pin 2 = input 2 (green wire)" Else CheckBoxPin2.Text = "Pin 2 = output 2 (green wire)"
-        TextBoxOnOffInputVoltage.Enabled = CheckBoxOnOffInputVoltage.Checked
-        TextBoxOnOffInputHys.Enabled = CheckBoxOnOffInputVoltage.Checked
+        FollowSettings()
 
         GroupBoxSettings.Enabled = True
         GroupBoxMonitor.Enabled = True
@@ -112,6 +104,29 @@ Partial Public Class ConfigForm
         LabelGeel.BackColor = System.Drawing.Color.Yellow
         LabelRood.BackColor = System.Drawing.Color.Red
         IgnoreChange = False
+    End Sub
+
+    ''' <summary>
+    ''' The rows and locks that the rule handlers (ConfigForm.4.vb) set, for the settings that
+    ''' LoadConfig or OpenSelectProcess filled in while IgnoreChange kept the handlers out.
+    ''' </summary>
+    Private Sub FollowSettings()
+        For Each Row As Control In {LabelIndex5Text4, LabelTemperatuur4, LabelCelcius4}
+            Row.Visible = CheckBoxTProtect.Checked
+        Next
+        For Each Row As Control In {LabelIndex7, LabelIndex7Text, LabelPin2BlockActive}
+            Row.Visible = CheckBoxVictronBMS.Checked
+        Next
+        CheckBoxPin2.Enabled = Not CheckBoxVictronBMS.Checked
+        If CheckBoxVictronBMS.Checked Then CheckBoxPin2.Text = "Pin 2 = input 2 (green wire)" Else CheckBoxPin2.Text = "Pin 2 = output 2 (green wire)"
+        TextBoxOnOffInputVoltage.Enabled = CheckBoxOnOffInputVoltage.Checked
+        TextBoxOnOffInputHys.Enabled = CheckBoxOnOffInputVoltage.Checked
+        ' Current source and voltage follower make pin 1 an analog input.
+        Dim AnalogPin1 As Boolean = CheckBoxCurrentSource.Checked Or CheckBoxVoltageFollower.Checked
+        For Each Box As Control In {RadioButtonAANUITInput, RadioButtonAANUITTril, CheckBoxPin1, RadioButtonConverterDualModeMaster, RadioButtonConverterDualModeSlave}
+            Box.Enabled = Not AnalogPin1
+        Next
+        If AnalogPin1 Then CheckBoxOnOffInputVoltage.Enabled = False : CheckBoxPin1.Text = "Pin 1 = analog input (purple wire)" Else CheckBoxPin1.Text = "Pin 1 = output 1 (purple wire)"
     End Sub
 
     ''' <summary>
@@ -201,6 +216,7 @@ Partial Public Class ConfigForm
             If TypeOf Found(0) Is CheckBox Then CType(Found(0), CheckBox).Checked = (Value = "1")
             If TypeOf Found(0) Is RadioButton Then CType(Found(0), RadioButton).Checked = (Value = "1")
         Next
+        FollowSettings()
         IgnoreChange = False
         If DemoMode = False And Lines.Count > 0 Then
             ButtonSendSettings.Enabled = True

@@ -76,4 +76,19 @@ Public Class FilesTests
                  Assert.Equal({"This file does not hold converter settings."}, Messages)
              End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ASettingsFileThatTurnsBmsOffFreesPin2AndHidesTheBmsRow()
+        OnUi(Sub()
+                 IO.File.WriteAllText(SettingsFile, "Converter settings" & vbCrLf & vbCrLf & "CheckBoxVictronBMS=0" & vbCrLf)
+                 LoadMain()
+                 main.GroupBoxSettings.Enabled = True
+                 main.CheckBoxVictronBMS.Checked = True
+                 [When](Function() Dialog("Load settings file") IsNot Nothing, Sub() Answer(Dialog("Load settings file"), SettingsFile))
+                 OpenSelect = 4
+                 main.OpenSelectProcess()
+                 Assert.Equal({False, True, False}, {main.CheckBoxVictronBMS.Checked, main.CheckBoxPin2.Enabled, main.LabelIndex7.Visible})
+                 Assert.Equal("Pin 2 = output 2 (green wire)", main.CheckBoxPin2.Text)
+             End Sub)
+    End Sub
 End Class

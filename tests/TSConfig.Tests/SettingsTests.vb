@@ -28,6 +28,27 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub ARefreshUndoesAnUnsentCurrentSourceLock_AReadCurrentSourceLocksPin1()
+        OnUi(Sub()
+                 Dim Conv As Converter = Link()
+                 ConnectNow()
+                 main.CheckBoxCurrentSource.Checked = True
+                 main.LoadConfig()
+                 Assert.Equal({False, True, True, True, True},
+                              {main.CheckBoxCurrentSource.Checked, main.CheckBoxPin1.Enabled, main.RadioButtonAANUITTril.Enabled,
+                               main.RadioButtonConverterDualModeMaster.Enabled, main.CheckBoxOnOffInputVoltage.Enabled})
+                 Assert.Equal("Pin 1 = output 1 (purple wire)", main.CheckBoxPin1.Text)
+
+                 Conv.SetRegister(",", 8)
+                 main.LoadConfig()
+                 Assert.Equal({True, False, False, False, False},
+                              {main.CheckBoxCurrentSource.Checked, main.CheckBoxPin1.Enabled, main.RadioButtonAANUITTril.Enabled,
+                               main.RadioButtonConverterDualModeMaster.Enabled, main.CheckBoxOnOffInputVoltage.Enabled})
+                 Assert.Equal("Pin 1 = analog input (purple wire)", main.CheckBoxPin1.Text)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub DecodingAndOptionsFollowTypeAndFirmware_AFailedReadChangesNothing()
         OnUi(Sub()
                  Dim Conv As Converter = Link(New Converter With {.ConverterType = "TS500", .Firmware = "v1.08"})
@@ -54,6 +75,12 @@ Public Class SettingsTests
                  Assert.Equal({True, True, True, True, False, False, True},
                               {main.OnOffInputVoltageEnabled, main.VProtectEnabled, main.TProtectEnabled, main.ButtonMaxOutCurrentSet.Visible,
                                main.LabelIin.Visible, main.TextBoxMaxInStroom.Enabled, main.LabelTemperatuur2.Visible})
+
+                 Conv.ConverterType = "TS100"
+                 ConnectNow()
+                 main.LoadConfig()
+                 Assert.Equal("14.4", main.TextBoxVoutSet.Text)
+                 Assert.Equal({True, True, True}, {main.LabelIin.Visible, main.TextBoxMaxInStroom.Enabled, main.LabelTemperatuur2.Visible})
              End Sub)
     End Sub
 
