@@ -118,7 +118,7 @@ Partial Public Class ConfigForm
             Row.Visible = CheckBoxVictronBMS.Checked
         Next
         CheckBoxPin2.Enabled = Not CheckBoxVictronBMS.Checked
-        If CheckBoxVictronBMS.Checked Then CheckBoxPin2.Text = "Pin 2 = input 2 (green wire)" Else CheckBoxPin2.Text = "Pin 2 = output 2 (green wire)"
+        If CheckBoxVictronBMS.Checked Then CheckBoxPin2.Text = "Pin 2 = input 2 (green wire)" Else CheckBoxPin2.Text = "Pin 2 = output 2 (green wire)" : LabelPin2BlockActive.Text = ""
         TextBoxOnOffInputVoltage.Enabled = CheckBoxOnOffInputVoltage.Checked
         TextBoxOnOffInputHys.Enabled = CheckBoxOnOffInputVoltage.Checked
         ' Current source and voltage follower make pin 1 an analog input.

@@ -84,11 +84,12 @@ Public Class FilesTests
                  LoadMain()
                  main.GroupBoxSettings.Enabled = True
                  main.CheckBoxVictronBMS.Checked = True
+                 main.LabelPin2BlockActive.Text = "Converter is blocked"
                  [When](Function() Dialog("Load settings file") IsNot Nothing, Sub() Answer(Dialog("Load settings file"), SettingsFile))
                  OpenSelect = 4
                  main.OpenSelectProcess()
                  Assert.Equal({False, True, False}, {main.CheckBoxVictronBMS.Checked, main.CheckBoxPin2.Enabled, main.LabelIndex7.Visible})
-                 Assert.Equal("Pin 2 = output 2 (green wire)", main.CheckBoxPin2.Text)
+                 Assert.Equal({"Pin 2 = output 2 (green wire)", ""}, {main.CheckBoxPin2.Text, main.LabelPin2BlockActive.Text})
              End Sub)
     End Sub
 End Class
