@@ -143,8 +143,7 @@ Partial Public Class ConfigForm
             If RequestMaxOutCurrentSet Then
                 GroupBoxHelp.Focus()
                 Application.DoEvents()
-                If Val(TextBoxMaxStroom.Text) < 0 Then TextBoxMaxStroom.Text = 0
-                command = Val(TextBoxMaxStroom.Text)
+                command = BoxByte(TextBoxMaxStroom)
                 Dim testv As Boolean
                 testv = CommS(3, 1, 300, "þÖ" + ChrW(command))
                 If testv = True Then
@@ -235,7 +234,7 @@ Partial Public Class ConfigForm
                     Wacht(Delay)
 
                     '--------------
-                    command = Val(TextBoxTrilSens.Text)
+                    command = BoxByte(TextBoxTrilSens)
                     If command = 0 Then command = 1
                     I = I + 1
                     testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "3" + ChrW(command))
@@ -243,49 +242,49 @@ Partial Public Class ConfigForm
                         Wacht(Delay)
 
                         '--------------
-                        command = Val(TextBoxSensorFilterReduction.Text)
+                        command = BoxByte(TextBoxSensorFilterReduction)
                         I = I + 1
                         testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "J" + ChrW(command))
                         If testv = True Then
                             Wacht(Delay)
 
                             '--------------
-                            command = Val(TextBoxTrilInschakelvertraging.Text)
+                            command = BoxByte(TextBoxTrilInschakelvertraging)
                             I = I + 1
                             testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "4" + ChrW(command))
                             If testv = True Then
                                 Wacht(Delay)
 
                                 '--------------
-                                command = Val(TextBoxTrilUitschakelvertraging.Text)
+                                command = BoxByte(TextBoxTrilUitschakelvertraging)
                                 I = I + 1
                                 testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "5" + ChrW(command))
                                 If testv = True Then
                                     Wacht(Delay)
 
                                     '--------------
-                                    command = Val(TextBoxTrilBlokkeertijd.Text)
+                                    command = BoxByte(TextBoxTrilBlokkeertijd)
                                     I = I + 1
                                     testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "6" + ChrW(command))
                                     If testv = True Then
                                         Wacht(Delay)
 
                                         '--------------
-                                        command = Val(TextBoxPin1Uitschakelvertraging.Text)
+                                        command = BoxByte(TextBoxPin1Uitschakelvertraging)
                                         I = I + 1
                                         testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "D" + ChrW(command))
                                         If testv = True Then
                                             Wacht(Delay)
 
                                             '--------------
-                                            command = Val(TextBoxPowerSaveTime.Text)
+                                            command = BoxByte(TextBoxPowerSaveTime)
                                             I = I + 1
                                             testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "C" + ChrW(command))
                                             If testv = True Then
                                                 Wacht(Delay)
 
                                                 '--------------
-                                                command = Val(TextBoxMaxStroom.Text)
+                                                command = BoxByte(TextBoxMaxStroom)
                                                 If ConverterType = "TS1600" Or ConverterType = "TS800C2" Or ConverterType = "TS4002" Then
                                                     If command < 8 Then command = 8
                                                 End If
@@ -299,7 +298,7 @@ Partial Public Class ConfigForm
                                                     If ConverterType = "TS1600" Or ConverterType = "TS800C2" Or ConverterType = "TS4002" Then
                                                         command = 0
                                                     Else
-                                                        command = Val(TextBoxMaxInStroom.Text)
+                                                        command = BoxByte(TextBoxMaxInStroom)
                                                     End If
 
                                                     I = I + 1
@@ -308,14 +307,14 @@ Partial Public Class ConfigForm
                                                         Wacht(Delay)
 
                                                         '--------------
-                                                        command = Val(TextBoxMaxTemp.Text)
+                                                        command = BoxByte(TextBoxMaxTemp)
                                                         I = I + 1
                                                         testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "2" + ChrW(command))
                                                         If testv = True Then
                                                             Wacht(Delay)
 
                                                             '--------------
-                                                            command = Val(TextBoxCurrentthr.Text)
+                                                            command = BoxByte(TextBoxCurrentthr)
                                                             I = I + 1
                                                             testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + ">" + ChrW(command))
                                                             If testv = True Then
@@ -446,14 +445,14 @@ Partial Public Class ConfigForm
                                 Wacht(Delay)
 
                                 '--------------
-                                command = Val(TextBoxPin2Inschakelvertraging.Text)
+                                command = BoxByte(TextBoxPin2Inschakelvertraging)
                                 I = I + 1
                                 testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "H" + ChrW(command))
                                 If testv = True Then
                                     Wacht(Delay)
 
                                     '--------------
-                                    command = Val(TextBoxPin2Uitschakelvertraging.Text)
+                                    command = BoxByte(TextBoxPin2Uitschakelvertraging)
                                     I = I + 1
                                     testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "I" + ChrW(command))
                                     If testv = True Then
@@ -1228,5 +1227,14 @@ Partial Public Class ConfigForm
         End If
     End Sub
 
+    ''' <summary>
+    ''' A setting box's value as the one byte that carries it to the converter. A value below 0 or
+    ''' above 255 is put back in the box as 0 or 255, so the box shows what is sent.
+    ''' </summary>
+    Private Function BoxByte(Box As TextBox) As Byte
+        If Val(Box.Text) < 0 Then Box.Text = "0"
+        If Val(Box.Text) > 255 Then Box.Text = "255"
+        Return Val(Box.Text)
+    End Function
 
 End Class

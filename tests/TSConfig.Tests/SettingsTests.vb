@@ -108,7 +108,7 @@ Public Class SettingsTests
     <Theory>
     <InlineData("TS1600", "ts2.10")>
     <InlineData("TS500", "v1.08")>
-    Public Sub SendAllSettings_ReadsBackWhatWasTyped_RefusesToCloseMeanwhile(Type As String, Firmware As String)
+    Public Sub SendAllSettings_ReadsBackWhatWasTyped_PutsByteBoxesInRange_RefusesToCloseMeanwhile(Type As String, Firmware As String)
         OnUi(Sub()
                  Dim Conv As Converter = Link(New Converter With {.ConverterType = Type, .Firmware = Firmware})
                  Dim Refused As Boolean = False, Window As ConfigForm = Nothing
@@ -118,6 +118,8 @@ Public Class SettingsTests
                                                                  main.TextBoxMaxStroom.Text = "25"
                                                                  main.TextBoxOnderspanning.Text = "11.9"
                                                                  main.CheckBoxPin2.Checked = True
+                                                                 main.TextBoxTrilSens.Text = "300"
+                                                                 main.TextBoxTrilBlokkeertijd.Text = "-5"
                                                                  main.ButtonSendSettings.PerformClick()
                                                              End Sub)
                  [When](Function() Conv.Register("/") = 0, Sub()
@@ -134,6 +136,8 @@ Public Class SettingsTests
                  Assert.True(Window.CheckBoxPin2.Checked)
                  Assert.False(Window.ButtonSendSettings.Enabled)
                  Assert.Equal(25, Conv.Register("1"))
+                 Assert.Equal({255, 0}, {Conv.Register("3"), Conv.Register("6")})
+                 Assert.Equal({"255", "0"}, {Window.TextBoxTrilSens.Text, Window.TextBoxTrilBlokkeertijd.Text})
                  Assert.Equal({"Monitoring is stopped." & vbCr & vbLf & "The application will be closed."}, Messages)
              End Sub)
     End Sub
@@ -168,10 +172,17 @@ Public Class SettingsTests
                                                                             main.TextBoxMaxStroom.Text = "30"
                                                                             main.ButtonMaxOutCurrentSet.PerformClick()
                                                                         End Sub)
-                 [When](Function() Conv.Register("1") = 30 And Not main.RequestMaxOutCurrentSet, Sub() main.Close())
+                 Dim Shown As String = ""
+                 [When](Function() Conv.Register("1") = 30 And Not main.RequestMaxOutCurrentSet, Sub()
+                                                                                                    Shown = main.TextBoxMaxStroom.Text
+                                                                                                    main.TextBoxMaxStroom.Text = "300"
+                                                                                                    main.ButtonMaxOutCurrentSet.PerformClick()
+                                                                                                End Sub)
+                 [When](Function() Conv.Register("1") = 255 And Not main.RequestMaxOutCurrentSet, Sub() main.Close())
                  Dim Window As ConfigForm = StartMain()
                  Pump(Function() Window.IsDisposed)
-                 Assert.Equal("30", Window.TextBoxMaxStroom.Text)
+                 Assert.Equal("30", Shown)
+                 Assert.Equal("255", Window.TextBoxMaxStroom.Text)
                  Assert.Empty(Messages)
              End Sub)
     End Sub
