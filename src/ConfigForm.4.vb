@@ -73,7 +73,7 @@ Partial Public Class ConfigForm
                 RadioButtonConverterDualModeMaster.Enabled = False
                 RadioButtonConverterDualModeSlave.Enabled = False
             Else
-                CheckBoxCurrentSource.Checked = False
+                CheckBoxVoltageFollower.Checked = False
             End If
         Else
             RadioButtonAANUITInput.Enabled = True

@@ -13,7 +13,8 @@ Public Class RulesTests
                  main.CheckBoxCurrentSource.Checked = False
                  main.softwareversie = "v1.08"
                  main.CheckBoxCurrentSource.Checked = True
-                 Assert.False(main.CheckBoxCurrentSource.Checked)
+                 main.CheckBoxVoltageFollower.Checked = True
+                 Assert.Equal({False, False}, {main.CheckBoxCurrentSource.Checked, main.CheckBoxVoltageFollower.Checked})
                  Assert.True(main.CheckBoxPin1.Enabled)
 
                  main.CheckBoxPin2.Checked = True
