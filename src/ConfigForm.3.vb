@@ -398,7 +398,7 @@ Partial Public Class ConfigForm
 
                     If VinSet < 0 Then
                         TextBoxPin2Inschakeldrempel.Text = "0"
-                        VinSet = 10
+                        VinSet = 0
                     End If
                     If VinSet > 30 Then
                         TextBoxPin2Inschakeldrempel.Text = "30"
@@ -497,7 +497,7 @@ Partial Public Class ConfigForm
                         EQSet = Val(OutValueString)
                         If EQSet < 5 Then
                             TextBoxVoutSet.Text = "5"
-                            EQSet = 10
+                            EQSet = 5
                         End If
                         If EQSet > 30 Then
                             TextBoxVoutSet.Text = "30"
@@ -704,11 +704,11 @@ Partial Public Class ConfigForm
                             VinSet = Val(OutValueString)        'same again
                             If VinSet < 9 Then
                                 TextBoxLEDGeel.Text = "9"
-                                VinSet = 10
+                                VinSet = 9
                             End If
                             If VinSet > 29 Then
                                 TextBoxLEDGeel.Text = "29"
-                                VinSet = 30
+                                VinSet = 29
                             End If
                             VinSet = VinSet - (VoutCorrectie / 1000) * VinSet
                             OutCode = 65.1264 * VinSet / 2.048
@@ -875,7 +875,7 @@ Partial Public Class ConfigForm
 
                         If VinSet < 0 Then
                             TextBoxVProtectVoltage.Text = "0"
-                            VinSet = 10
+                            VinSet = 0
                         End If
                         If VinSet > 30 Then
                             TextBoxVProtectVoltage.Text = "30"
