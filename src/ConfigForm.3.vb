@@ -951,6 +951,13 @@ Partial Public Class ConfigForm
                         Exit Do
                     Else
                         If SerPort.IsOpen() Then SerPort.Close()
+                        Proog = Proog - 1
+                        If Proog = 0 Then
+                            BlockClose = False
+                            Me.Cursor = Cursors.Default
+                            MsgBox("Settings could not be programmed correctly (error index " & Format(I, "") & ")." + Chr(13) + "Reset the converter and try again.", MsgBoxStyle.Exclamation)
+                            Exit Do
+                        End If
                     End If
                 End If
                 Loop

@@ -7,7 +7,8 @@
 ' file that keeps the programmed firmware image.
 '
 ' Protocol: every message starts with FE; a reply has the length the program asks for.
-'   FE d 1F r v      write register r (20h to 7Fh) with v, for d = 1 or 2; reply: the same 5 bytes.
+'   FE d 1F r v      write register r (20h to 7Fh) with v, for d = 1 or 2; reply: the same 5 bytes,
+'                    none for a register named in Mute (a test's converter whose replies get lost).
 '   FE "%"           reply FE "%".
 '   FE "9"           restart; reply FE "9", and the live state starts again.
 '   FE D6 v          maximum output current (register "1") = v at once; reply FE D6 v, then,
@@ -35,6 +36,7 @@ Public Class Converter
     Public Firmware As String = "ts2.10"
     Public Serial As String = "16001234"
     Public ImageFile As String
+    Public Mute As String = ""
     Private Link, Reply As Stream
     Private Started As Date = Now
     Private LastUpdate As Date = Now
@@ -129,6 +131,7 @@ Public Class Converter
                 Dim Marker As Integer = ReadByte(), Reg As Integer = ReadByte(), Value As Integer = ReadByte()
                 If Marker <> &H1F Or Reg < 32 Or Reg > 127 Then Exit Sub
                 Registers(Reg - 32) = CByte(Value)
+                If Mute.Contains(ChrW(Reg)) Then Exit Sub
                 Send(&HFE, Command, Marker, Reg, Value)
             Case AscW("%") : Send(&HFE, Command)
             Case AscW("9") : Restart() : Send(&HFE, Command)

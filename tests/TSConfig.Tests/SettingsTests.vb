@@ -143,6 +143,24 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub SendGivesUpAfterThreeTriesWhoseLastWriteIsNotAnswered()
+        OnUi(Sub()
+                 Link(New Converter With {.Mute = "/"})
+                 ConnectOnCom7()
+                 [When](Function() main.ButtonReset.Enabled, Sub()
+                                                                 main.TextBoxMaxTemp.Text = "70"
+                                                                 main.ButtonSendSettings.PerformClick()
+                                                             End Sub)
+                 [When](Function() Messages.Count = 7, Sub() main.Close())
+                 Dim Window As ConfigForm = StartMain()
+                 Pump(Function() Window.IsDisposed)
+                 Assert.Equal(6, Messages.Where(Function(m) m = "No answer from the converter (timeout).").Count())
+                 Assert.StartsWith("Settings could not be programmed correctly", Messages(6))
+                 Assert.False(BlockClose)
+             End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ResetRestartsTheConverterAndReloads()
         OnUi(Sub()
                  Link()
