@@ -190,16 +190,16 @@ Public Class SettingsTests
                                                                             main.TextBoxMaxStroom.Text = "30"
                                                                             main.ButtonMaxOutCurrentSet.PerformClick()
                                                                         End Sub)
-                 Dim Shown As String = ""
+                 Dim ShownAt30 As String = ""
                  [When](Function() Conv.Register("1") = 30 And Not main.RequestMaxOutCurrentSet, Sub()
-                                                                                                    Shown = main.TextBoxMaxStroom.Text
+                                                                                                    ShownAt30 = main.TextBoxMaxStroom.Text
                                                                                                     main.TextBoxMaxStroom.Text = "300"
                                                                                                     main.ButtonMaxOutCurrentSet.PerformClick()
                                                                                                 End Sub)
                  [When](Function() Conv.Register("1") = 255 And Not main.RequestMaxOutCurrentSet, Sub() main.Close())
                  Dim Window As ConfigForm = StartMain()
                  Pump(Function() Window.IsDisposed)
-                 Assert.Equal("30", Shown)
+                 Assert.Equal("30", ShownAt30)
                  Assert.Equal("255", Window.TextBoxMaxStroom.Text)
                  Assert.Empty(Messages)
              End Sub)
