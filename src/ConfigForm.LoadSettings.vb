@@ -107,7 +107,7 @@ Partial Public Class ConfigForm
     End Sub
 
     ''' <summary>
-    ''' The rows and locks that the rule handlers (ConfigForm.4.vb) set, for the settings that
+    ''' The rows and locks that the rule handlers (ConfigForm.Handlers.vb) set, for the settings that
     ''' LoadConfig or OpenSelectProcess filled in while IgnoreChange kept the handlers out.
     ''' </summary>
     Private Sub FollowSettings()
@@ -127,35 +127,6 @@ Partial Public Class ConfigForm
             Box.Enabled = Not AnalogPin1
         Next
         If AnalogPin1 Then CheckBoxOnOffInputVoltage.Enabled = False : CheckBoxPin1.Text = "Pin 1 = analog input (purple wire)" Else CheckBoxPin1.Text = "Pin 1 = output 1 (purple wire)"
-    End Sub
-
-    ''' <summary>
-    ''' One read of the live values (stubs/converter documents the reply) into the Monitor group.
-    ''' Three failed reads in a row make monitor stop with "Communication lost".
-    ''' </summary>
-    Public Sub Get_Data()
-        SkipTimeoutMessage = True
-        Dim Answered As Boolean = CommS(14, 0, 500, "þM")
-        SkipTimeoutMessage = False
-        If Answered = False Then
-            Commfalsecounter += 1
-            If SerPort.IsOpen = False Then Connected = False
-            Exit Sub
-        End If
-        Commfalsecounter = 0
-        Dim Signed = Function(i As Integer) If(Recbuf(i) > 127, Recbuf(i) - 256, Recbuf(i))
-        LabelSpanningIN.Text = Format((Recbuf(0) * 256 + Recbuf(1)) * 2.048 / 65.1264, "0.00")
-        LabelSpanningUIT.Text = Format((Recbuf(2) * 256 + Recbuf(3)) * 2.048 / 65.1264, "0.00")
-        LabelIin.Text = Recbuf(4)
-        LabelIuit.Text = Recbuf(5)
-        LabelTemperatuur.Text = Signed(6)
-        LabelTemperatuur2.Text = Signed(7)
-        LabelTemperatuur3.Text = Signed(8)
-        LabelTemperatuur4.Text = Signed(9)
-        LabelInschakelvertraging.Text = Recbuf(10)
-        LabelUitschakelvertraging.Text = Recbuf(11)
-        LabelBlokkeer.Text = Recbuf(12)
-        If Recbuf(13) = 1 Then LabelPin2BlockActive.Text = "Converter is blocked" Else LabelPin2BlockActive.Text = "-"
     End Sub
 
     ''' <summary>

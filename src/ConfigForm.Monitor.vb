@@ -1244,4 +1244,33 @@ Partial Public Class ConfigForm
         Return Val(Box.Text)
     End Function
 
+    ''' <summary>
+    ''' One read of the live values (stubs/converter documents the reply) into the Monitor group.
+    ''' Three failed reads in a row make monitor stop with "Communication lost".
+    ''' </summary>
+    Public Sub Get_Data()
+        SkipTimeoutMessage = True
+        Dim Answered As Boolean = CommS(14, 0, 500, "þM")
+        SkipTimeoutMessage = False
+        If Answered = False Then
+            Commfalsecounter += 1
+            If SerPort.IsOpen = False Then Connected = False
+            Exit Sub
+        End If
+        Commfalsecounter = 0
+        Dim Signed = Function(i As Integer) If(Recbuf(i) > 127, Recbuf(i) - 256, Recbuf(i))
+        LabelSpanningIN.Text = Format((Recbuf(0) * 256 + Recbuf(1)) * 2.048 / 65.1264, "0.00")
+        LabelSpanningUIT.Text = Format((Recbuf(2) * 256 + Recbuf(3)) * 2.048 / 65.1264, "0.00")
+        LabelIin.Text = Recbuf(4)
+        LabelIuit.Text = Recbuf(5)
+        LabelTemperatuur.Text = Signed(6)
+        LabelTemperatuur2.Text = Signed(7)
+        LabelTemperatuur3.Text = Signed(8)
+        LabelTemperatuur4.Text = Signed(9)
+        LabelInschakelvertraging.Text = Recbuf(10)
+        LabelUitschakelvertraging.Text = Recbuf(11)
+        LabelBlokkeer.Text = Recbuf(12)
+        If Recbuf(13) = 1 Then LabelPin2BlockActive.Text = "Converter is blocked" Else LabelPin2BlockActive.Text = "-"
+    End Sub
+
 End Class
