@@ -166,7 +166,7 @@ Partial Public Class ConfigForm
                 Dim Adres2 As Byte
                 Dim Delay As Byte
                 Dim I As Integer = 0
-                Dim Err As Byte
+                Dim Threshold As Byte
                 Dim Temp As Double
                 Dim EQSet As Double
                 Dim VinSet As Double
@@ -205,7 +205,7 @@ Partial Public Class ConfigForm
                 ' Requested settings are sent to the converter
                 '---------------------------------------------------------------------------------
                 ExitLoop = False
-                Dim Proog As Byte = 3
+                Dim TriesLeft As Byte = 3
                 Do
                 Wacht(100)
                 I = I + 1
@@ -829,25 +829,25 @@ Partial Public Class ConfigForm
                             If Val(TextBoxTProtectTemp1.Text) > 100 Then TextBoxTProtectTemp1.Text = "100"
                             If Val(TextBoxTProtectTemp1.Text) < -100 Then TextBoxTProtectTemp1.Text = "-100"
                             If Val(TextBoxTProtectTemp1.Text) < 0 Then
-                                Err = Val(TextBoxTProtectTemp1.Text) + 256
+                                Threshold = Val(TextBoxTProtectTemp1.Text) + 256
                             Else
-                                Err = Val(TextBoxTProtectTemp1.Text)
+                                Threshold = Val(TextBoxTProtectTemp1.Text)
                             End If
 
                             I = I + 1
-                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "g" + ChrW(Err))
+                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "g" + ChrW(Threshold))
                             If testv = True Then
                                 Wacht(Delay)
                                 If Val(TextBoxTProtectTemp2.Text) > 100 Then TextBoxTProtectTemp2.Text = "100"
                                 If Val(TextBoxTProtectTemp2.Text) < -100 Then TextBoxTProtectTemp2.Text = "-100"
                                 If Val(TextBoxTProtectTemp2.Text) < 0 Then
-                                    Err = Val(TextBoxTProtectTemp2.Text) + 256
+                                    Threshold = Val(TextBoxTProtectTemp2.Text) + 256
                                 Else
-                                    Err = Val(TextBoxTProtectTemp2.Text)
+                                    Threshold = Val(TextBoxTProtectTemp2.Text)
                                 End If
 
                                 I = I + 1
-                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "h" + ChrW(Err))
+                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "h" + ChrW(Threshold))
                                 If testv = True Then
                                     Wacht(Delay)
                                 Else
@@ -918,8 +918,8 @@ Partial Public Class ConfigForm
                 End If
                 '---------------------------------------------------------------------------------
                 If ExitLoop = True Then
-                    Proog = Proog - 1
-                    If Proog = 0 Then
+                    TriesLeft = TriesLeft - 1
+                    If TriesLeft = 0 Then
                         BlockClose = False
                         Me.Cursor = Cursors.Default
                         MsgBox("Settings could not be programmed correctly (error index " & Format(I, "") & ")." + Chr(13) + "Reset the converter and try again.", MsgBoxStyle.Exclamation)
@@ -951,8 +951,8 @@ Partial Public Class ConfigForm
                         Exit Do
                     Else
                         If SerPort.IsOpen() Then SerPort.Close()
-                        Proog = Proog - 1
-                        If Proog = 0 Then
+                        TriesLeft = TriesLeft - 1
+                        If TriesLeft = 0 Then
                             BlockClose = False
                             Me.Cursor = Cursors.Default
                             MsgBox("Settings could not be programmed correctly (error index " & Format(I, "") & ")." + Chr(13) + "Reset the converter and try again.", MsgBoxStyle.Exclamation)
