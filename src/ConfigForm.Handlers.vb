@@ -449,10 +449,9 @@ Partial Public Class ConfigForm
     End Sub
 
     ''' <summary>
-    ''' Despite its name, this handler is wired to the temperature-control box, which shows the help
-    ''' for index 22.
+    ''' The maximum output current box and the temperature-control box share help index 22.
     ''' </summary>
-    Private Sub TextBoxMaxStroom_MouseHover(sender As Object, e As EventArgs) Handles CheckBoxTempControl.MouseHover
+    Private Sub TextBoxMaxStroom_MouseHover(sender As Object, e As EventArgs) Handles TextBoxMaxStroom.MouseHover, CheckBoxTempControl.MouseHover
         TextBoxHelp.Text = HelpText(22)
     End Sub
 
@@ -836,9 +835,9 @@ Partial Public Class ConfigForm
     End Sub
 
     ''' <summary>
-    ''' All controls inside the temperature protection panel share help index 80.
+    ''' The temperature protection box and all controls inside its panel share help index 80.
     ''' </summary>
-    Private Sub CheckBoxTProtect_MouseHover(sender As Object, e As EventArgs) Handles TextBoxTProtectTemp1.MouseHover, TextBoxTProtectTemp2.MouseHover _
+    Private Sub CheckBoxTProtect_MouseHover(sender As Object, e As EventArgs) Handles CheckBoxTProtect.MouseHover, TextBoxTProtectTemp1.MouseHover, TextBoxTProtectTemp2.MouseHover _
         , TextBoxTProtectCurrent.MouseHover, LabelIndex80Text1.MouseHover, LabelIndex80Text2.MouseHover, LabelIndex80Text4.MouseHover
         TextBoxHelp.Text = HelpText(80)
     End Sub

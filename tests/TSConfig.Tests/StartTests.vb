@@ -13,6 +13,10 @@ Public Class StartTests
                                                                         Help = main.HelpText(20)
                                                                         Hover(main.TextBoxTrilSens)
                                                                         Hovered.Add(main.TextBoxHelp.Text)
+                                                                        Hover(main.TextBoxMaxStroom)
+                                                                        Hovered.Add(main.TextBoxHelp.Text)
+                                                                        Hover(main.CheckBoxTProtect)
+                                                                        Hovered.Add(main.TextBoxHelp.Text)
                                                                         main.ButtonExitDemoMode.PerformClick()
                                                                     End Sub)
                  [When](Function() Shown(Of connect)() IsNot Nothing, Sub()
@@ -25,7 +29,7 @@ Public Class StartTests
                  Assert.Equal("14.4", Vout)
                  Assert.False(Warning)
                  Assert.StartsWith("Output voltage", Help)
-                 Assert.Equal({Window.HelpText(51)}, Hovered)
+                 Assert.Equal({Window.HelpText(51), Window.HelpText(22), Window.HelpText(80)}, Hovered)
              End Sub)
     End Sub
 End Class
