@@ -209,7 +209,7 @@ Partial Public Class ConfigForm
                 Do
                 Wacht(100)
                 I = I + 1
-                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "/" & Chr(0))
+                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "/" & Chr(0))
                 If testv = True Then
                     Wacht(Delay)
                     I = I + 1
@@ -229,7 +229,7 @@ Partial Public Class ConfigForm
                 If CheckBoxIndicatorFlash.Checked = True Then command = command + 128
                 '--------------
                 I = I + 1
-                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "*" + ChrW(command))
+                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "*" + ChrW(command))
                 If testv = True Then
                     Wacht(Delay)
 
@@ -237,49 +237,49 @@ Partial Public Class ConfigForm
                     command = BoxByte(TextBoxTrilSens)
                     If command = 0 Then command = 1
                     I = I + 1
-                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "3" + ChrW(command))
+                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "3" + ChrW(command))
                     If testv = True Then
                         Wacht(Delay)
 
                         '--------------
                         command = BoxByte(TextBoxSensorFilterReduction)
                         I = I + 1
-                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "J" + ChrW(command))
+                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "J" + ChrW(command))
                         If testv = True Then
                             Wacht(Delay)
 
                             '--------------
                             command = BoxByte(TextBoxTrilInschakelvertraging)
                             I = I + 1
-                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "4" + ChrW(command))
+                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "4" + ChrW(command))
                             If testv = True Then
                                 Wacht(Delay)
 
                                 '--------------
                                 command = BoxByte(TextBoxTrilUitschakelvertraging)
                                 I = I + 1
-                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "5" + ChrW(command))
+                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "5" + ChrW(command))
                                 If testv = True Then
                                     Wacht(Delay)
 
                                     '--------------
                                     command = BoxByte(TextBoxTrilBlokkeertijd)
                                     I = I + 1
-                                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "6" + ChrW(command))
+                                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "6" + ChrW(command))
                                     If testv = True Then
                                         Wacht(Delay)
 
                                         '--------------
                                         command = BoxByte(TextBoxPin1Uitschakelvertraging)
                                         I = I + 1
-                                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "D" + ChrW(command))
+                                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "D" + ChrW(command))
                                         If testv = True Then
                                             Wacht(Delay)
 
                                             '--------------
                                             command = BoxByte(TextBoxPowerSaveTime)
                                             I = I + 1
-                                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "C" + ChrW(command))
+                                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "C" + ChrW(command))
                                             If testv = True Then
                                                 Wacht(Delay)
 
@@ -290,7 +290,7 @@ Partial Public Class ConfigForm
                                                 End If
 
                                                 I = I + 1
-                                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "1" + ChrW(command))
+                                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "1" + ChrW(command))
                                                 If testv = True Then
                                                     Wacht(Delay)
 
@@ -302,21 +302,21 @@ Partial Public Class ConfigForm
                                                     End If
 
                                                     I = I + 1
-                                                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "A" + ChrW(command))
+                                                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "A" + ChrW(command))
                                                     If testv = True Then
                                                         Wacht(Delay)
 
                                                         '--------------
                                                         command = BoxByte(TextBoxMaxTemp)
                                                         I = I + 1
-                                                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "2" + ChrW(command))
+                                                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "2" + ChrW(command))
                                                         If testv = True Then
                                                             Wacht(Delay)
 
                                                             '--------------
                                                             command = BoxByte(TextBoxCurrentthr)
                                                             I = I + 1
-                                                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + ">" + ChrW(command))
+                                                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + ">" + ChrW(command))
                                                             If testv = True Then
                                                                 Wacht(Delay)
 
@@ -332,7 +332,7 @@ Partial Public Class ConfigForm
                                                                 If CheckBoxTempControl.Checked = True Then command = command + 128
 
                                                                 I = I + 1
-                                                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "," + ChrW(command))
+                                                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "," + ChrW(command))
                                                                 If testv = True Then
                                                                     Wacht(Delay)
 
@@ -340,7 +340,7 @@ Partial Public Class ConfigForm
                                                                     command = 0
                                                                     If CheckBoxVoltageFollower.Checked = True Then command = command + 2
                                                                     I = I + 1
-                                                                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "+" + ChrW(command))
+                                                                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "+" + ChrW(command))
                                                                     If testv = True Then
                                                                         Wacht(Delay)
                                                                     Else
@@ -391,10 +391,8 @@ Partial Public Class ConfigForm
                     pos = InStr(1, OutValueString, ",")
                     If pos > 0 Then
                         OutValueString = OutValueString.Replace(",", ".")
-                    Else
-                        OutValueString = OutValueString         'same again
                     End If
-                    VinSet = Val(OutValueString)         'same again
+                    VinSet = Val(OutValueString)
 
                     If VinSet < 0 Then
                         TextBoxPin2Inschakeldrempel.Text = "0"
@@ -411,11 +409,11 @@ Partial Public Class ConfigForm
                     OutAdreslow = OutCode - OutAdreshigh * 256
                     SkipTimeoutMessage = False
                     I = I + 1
-                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "E" + ChrW(OutAdreshigh))
+                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "E" + ChrW(OutAdreshigh))
                     If testv = True Then
                         Wacht(Delay)
                         I = I + 1
-                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "F" + ChrW(OutAdreslow))
+                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "F" + ChrW(OutAdreslow))
                         If testv = True Then
                             Wacht(Delay)
 
@@ -423,10 +421,8 @@ Partial Public Class ConfigForm
                             pos = InStr(1, OutValueString, ",")
                             If pos > 0 Then
                                 OutValueString = OutValueString.Replace(",", ".")
-                            Else
-                                OutValueString = OutValueString         'same again
                             End If
-                            VinSet = Val(OutValueString)         'same again
+                            VinSet = Val(OutValueString)
 
                             If VinSet < 0.1 Then
                                 TextBoxPin2Hys.Text = "0.1"
@@ -440,21 +436,21 @@ Partial Public Class ConfigForm
                             OutAdreslow = OutCode
                             '--------------
                             I = I + 1
-                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "G" + ChrW(OutAdreslow))
+                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "G" + ChrW(OutAdreslow))
                             If testv = True Then
                                 Wacht(Delay)
 
                                 '--------------
                                 command = BoxByte(TextBoxPin2Inschakelvertraging)
                                 I = I + 1
-                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "H" + ChrW(command))
+                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "H" + ChrW(command))
                                 If testv = True Then
                                     Wacht(Delay)
 
                                     '--------------
                                     command = BoxByte(TextBoxPin2Uitschakelvertraging)
                                     I = I + 1
-                                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "I" + ChrW(command))
+                                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "I" + ChrW(command))
                                     If testv = True Then
                                         Wacht(Delay)
                                     Else
@@ -479,13 +475,11 @@ Partial Public Class ConfigForm
                     pos = InStr(1, OutValueString, ",")
                     If pos > 0 Then
                         OutValueString = OutValueString.Replace(",", ".")
-                    Else
-                        OutValueString = OutValueString         'same again
                     End If
 
                     '--------------
                     If CheckBoxVoltageFollower.Checked = True Then
-                        EQSet = Val(OutValueString) 'same again
+                        EQSet = Val(OutValueString)
                         If EQSet < 10 Then OutValueString = "10"
                         If EQSet > 19 Then
                             EQSet = 19
@@ -524,13 +518,13 @@ Partial Public Class ConfigForm
                         OutAdreslow = OutCode - OutAdreshigh * 256
                         '--------------
                         I = I + 1
-                        testv = CommS(5, 1, 100, "þ" + ChrW(2) + "" + ChrW(31) + "m" + ChrW(OutAdreshigh))
+                        testv = CommS(5, 1, 100, "þ" + ChrW(2) + ChrW(31) + "m" + ChrW(OutAdreshigh))
                         If testv = True Then
                             Wacht(Delay)
 
                             '--------------
                             I = I + 1
-                            testv = CommS(5, 1, 100, "þ" + ChrW(2) + "" + ChrW(31) + "n" + ChrW(OutAdreslow))
+                            testv = CommS(5, 1, 100, "þ" + ChrW(2) + ChrW(31) + "n" + ChrW(OutAdreslow))
                             If testv = True Then
                                 Wacht(Delay)
                             Else
@@ -542,7 +536,7 @@ Partial Public Class ConfigForm
 
 
                     Else
-                        EQSet = Val(OutValueString)         'same again
+                        EQSet = Val(OutValueString)
                         If EQSet < 10 Then
                             TextBoxVoutSet.Text = "10"
                             EQSet = 10
@@ -557,7 +551,7 @@ Partial Public Class ConfigForm
                         If Temp < 0 Then Temp = 0
                         command = Temp
                         I = I + 1
-                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "0" + ChrW(command))
+                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "0" + ChrW(command))
                         If testv = True Then
                             Wacht(Delay)
 
@@ -568,13 +562,13 @@ Partial Public Class ConfigForm
 
                             '--------------
                             I = I + 1
-                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "?" + ChrW(OutAdreshigh))
+                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "?" + ChrW(OutAdreshigh))
                             If testv = True Then
                                 Wacht(Delay)
 
                                 '--------------
                                 I = I + 1
-                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "@" + ChrW(OutAdreslow))
+                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "@" + ChrW(OutAdreslow))
                                 If testv = True Then
                                     Wacht(Delay)
                                 Else
@@ -594,10 +588,8 @@ Partial Public Class ConfigForm
                     pos = InStr(1, OutValueString, ",")
                     If pos > 0 Then
                         OutValueString = OutValueString.Replace(",", ".")
-                    Else
-                        OutValueString = OutValueString         'same again
                     End If
-                    VinSet = Val(OutValueString)         'same again
+                    VinSet = Val(OutValueString)
 
 
                     If VinSet < 10 Then
@@ -614,12 +606,12 @@ Partial Public Class ConfigForm
                     OutAdreslow = OutCode - OutAdreshigh * 256
                     '--------------
                     I = I + 1
-                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "7" + ChrW(OutAdreshigh))
+                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "7" + ChrW(OutAdreshigh))
                     If testv = True Then
                         Wacht(Delay)
                         '--------------
                         I = I + 1
-                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "8" + ChrW(OutAdreslow))
+                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "8" + ChrW(OutAdreslow))
                         If testv = True Then
                             Wacht(Delay)
                         Else
@@ -635,10 +627,8 @@ Partial Public Class ConfigForm
                     pos = InStr(1, OutValueString, ",")
                     If pos > 0 Then
                         OutValueString = OutValueString.Replace(",", ".")
-                    Else
-                        OutValueString = OutValueString         'same again
                     End If
-                    VinSet = Val(OutValueString)         'same again
+                    VinSet = Val(OutValueString)
 
                     If VinSet < 0.1 Then
                         TextBoxHyst.Text = "0.1"
@@ -653,7 +643,7 @@ Partial Public Class ConfigForm
 
                     '--------------
                     I = I + 1
-                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "9" + ChrW(OutAdreslow))
+                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "9" + ChrW(OutAdreslow))
                     If testv = True Then
                         Wacht(Delay)
                     Else
@@ -666,10 +656,8 @@ Partial Public Class ConfigForm
                     pos = InStr(1, OutValueString, ",")
                     If pos > 0 Then
                         OutValueString = OutValueString.Replace(",", ".")
-                    Else
-                        OutValueString = OutValueString         'same again
                     End If
-                    VinSet = Val(OutValueString)        'same again
+                    VinSet = Val(OutValueString)
                     If VinSet < 10 Then
                         TextBoxLEDGroen.Text = "10"
                         VinSet = 10
@@ -685,12 +673,12 @@ Partial Public Class ConfigForm
 
                     '--------------
                     I = I + 1
-                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + ":" + ChrW(OutAdreshigh))
+                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + ":" + ChrW(OutAdreshigh))
                     If testv = True Then
                         Wacht(Delay)
                         '--------------
                         I = I + 1
-                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + ";" + ChrW(OutAdreslow))
+                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + ";" + ChrW(OutAdreslow))
                         If testv = True Then
                             Wacht(Delay)
 
@@ -698,10 +686,8 @@ Partial Public Class ConfigForm
                             pos = InStr(1, OutValueString, ",")
                             If pos > 0 Then
                                 OutValueString = OutValueString.Replace(",", ".")
-                            Else
-                                OutValueString = OutValueString         'same again
                             End If
-                            VinSet = Val(OutValueString)        'same again
+                            VinSet = Val(OutValueString)
                             If VinSet < 9 Then
                                 TextBoxLEDGeel.Text = "9"
                                 VinSet = 9
@@ -717,12 +703,12 @@ Partial Public Class ConfigForm
 
                             '--------------
                             I = I + 1
-                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "<" + ChrW(OutAdreshigh))
+                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "<" + ChrW(OutAdreshigh))
                             If testv = True Then
                                 Wacht(Delay)
                                 '--------------
                                 I = I + 1
-                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "=" + ChrW(OutAdreslow))
+                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "=" + ChrW(OutAdreslow))
                                 If testv = True Then
                                     Wacht(Delay)
                                 Else
@@ -746,11 +732,9 @@ Partial Public Class ConfigForm
                         pos = InStr(1, OutValueString, ",")
                         If pos > 0 Then
                             OutValueString = OutValueString.Replace(",", ".")
-                        Else
-                            OutValueString = OutValueString         'same again
                         End If
 
-                        VinSet = Val(OutValueString)         'same again
+                        VinSet = Val(OutValueString)
 
                         If VinSet < 10 Then
                             TextBoxOnOffInputVoltage.Text = "10"
@@ -766,12 +750,12 @@ Partial Public Class ConfigForm
                         OutAdreslow = OutCode - OutAdreshigh * 256
                         '--------------
                         I = I + 1
-                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "`" + ChrW(OutAdreshigh))
+                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "`" + ChrW(OutAdreshigh))
                         If testv = True Then
                             Wacht(Delay)
                             '--------------
                             I = I + 1
-                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "a" + ChrW(OutAdreslow))
+                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "a" + ChrW(OutAdreslow))
                             If testv = True Then
                                 Wacht(Delay)
                             Else
@@ -787,10 +771,8 @@ Partial Public Class ConfigForm
                         pos = InStr(1, OutValueString, ",")
                         If pos > 0 Then
                             OutValueString = OutValueString.Replace(",", ".")
-                        Else
-                            OutValueString = OutValueString         'same again
                         End If
-                        VinSet = Val(OutValueString)         'same again
+                        VinSet = Val(OutValueString)
 
                         If VinSet < 0.1 Then
                             TextBoxOnOffInputHys.Text = "0.1"
@@ -805,7 +787,7 @@ Partial Public Class ConfigForm
 
                         '--------------
                         I = I + 1
-                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "b" + ChrW(OutAdreslow))
+                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "b" + ChrW(OutAdreslow))
                         If testv = True Then
                             Wacht(Delay)
                         Else
@@ -823,7 +805,7 @@ Partial Public Class ConfigForm
                         If Val(TextBoxTProtectCurrent.Text) > 100 Then TextBoxTProtectCurrent.Text = "100"
                         command = Val(TextBoxTProtectCurrent.Text)
                         I = I + 1
-                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "f" + ChrW(command))
+                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "f" + ChrW(command))
                         If testv = True Then
                             Wacht(Delay)
                             If Val(TextBoxTProtectTemp1.Text) > 100 Then TextBoxTProtectTemp1.Text = "100"
@@ -835,7 +817,7 @@ Partial Public Class ConfigForm
                             End If
 
                             I = I + 1
-                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "g" + ChrW(Threshold))
+                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "g" + ChrW(Threshold))
                             If testv = True Then
                                 Wacht(Delay)
                                 If Val(TextBoxTProtectTemp2.Text) > 100 Then TextBoxTProtectTemp2.Text = "100"
@@ -847,7 +829,7 @@ Partial Public Class ConfigForm
                                 End If
 
                                 I = I + 1
-                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "h" + ChrW(Threshold))
+                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "h" + ChrW(Threshold))
                                 If testv = True Then
                                     Wacht(Delay)
                                 Else
@@ -868,10 +850,8 @@ Partial Public Class ConfigForm
                         pos = InStr(1, OutValueString, ",")
                         If pos > 0 Then
                             OutValueString = OutValueString.Replace(",", ".")
-                        Else
-                            OutValueString = OutValueString         'same again
                         End If
-                        VinSet = Val(OutValueString)         'same again
+                        VinSet = Val(OutValueString)
 
                         If VinSet < 0 Then
                             TextBoxVProtectVoltage.Text = "0"
@@ -887,12 +867,12 @@ Partial Public Class ConfigForm
                         OutAdreslow = OutCode - OutAdreshigh * 256
                         '--------------
                         I = I + 1
-                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "c" + ChrW(OutAdreshigh))
+                        testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "c" + ChrW(OutAdreshigh))
                         If testv = True Then
                             Wacht(Delay)
                             '--------------
                             I = I + 1
-                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "d" + ChrW(OutAdreslow))
+                            testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "d" + ChrW(OutAdreslow))
                             If testv = True Then
                                 Wacht(Delay)
                                 If ConverterType = "TS1600" Or ConverterType = "TS800C2" Or ConverterType = "TS4002" Or ConverterType = "TS100" Then
@@ -902,7 +882,7 @@ Partial Public Class ConfigForm
                                 If Val(TextBoxVProtectCurrent.Text) > 100 Then TextBoxVProtectCurrent.Text = "100"
                                 command = Val(TextBoxVProtectCurrent.Text)
                                 I = I + 1
-                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "e" + ChrW(command))
+                                testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "e" + ChrW(command))
                                 If testv = True Then
                                     Wacht(Delay)
                                 Else
@@ -937,7 +917,7 @@ Partial Public Class ConfigForm
                         LoadConfig()
                     End If
                     I = I + 1
-                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + "" + ChrW(31) + "/" & ChrW(128))
+                    testv = CommS(5, Adres1, 100, "þ" + ChrW(Adres2) + ChrW(31) + "/" & ChrW(128))
                     If testv = True Then
                         Wacht(Delay)
                         I = I + 1

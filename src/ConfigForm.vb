@@ -186,7 +186,6 @@ Partial Public Class ConfigForm
         ' English is used whatever index was stored.
         TaalIndex = 1 'override: language to english
 
-        Dim option1Help As Integer = Val(GetSetting(Application.ProductName, "options", "help", "1"))
         ' Help is always shown at start-up and the options help box is checked, whatever "help"
         ' value is stored.
         TextBoxHelp.Visible = True
