@@ -902,7 +902,7 @@ Partial Public Class ConfigForm
                     If TriesLeft = 0 Then
                         BlockClose = False
                         Me.Cursor = Cursors.Default
-                        MsgBox("Settings could not be programmed correctly (error index " & Format(I, "") & ")." + Chr(13) + "Reset the converter and try again.", MsgBoxStyle.Exclamation)
+                        MsgBox("Settings could not be programmed correctly (error index " & Format(I, "") & ")." + vbCr + "Reset the converter and try again.", MsgBoxStyle.Exclamation)
                         Exit Do
                     Else
                         If SerPort.IsOpen() Then SerPort.Close()
@@ -935,7 +935,7 @@ Partial Public Class ConfigForm
                         If TriesLeft = 0 Then
                             BlockClose = False
                             Me.Cursor = Cursors.Default
-                            MsgBox("Settings could not be programmed correctly (error index " & Format(I, "") & ")." + Chr(13) + "Reset the converter and try again.", MsgBoxStyle.Exclamation)
+                            MsgBox("Settings could not be programmed correctly (error index " & Format(I, "") & ")." + vbCr + "Reset the converter and try again.", MsgBoxStyle.Exclamation)
                             Exit Do
                         End If
                     End If
@@ -978,128 +978,128 @@ Partial Public Class ConfigForm
                 RequestSaveConfiguration = False
                 Me.Cursor = Cursors.AppStarting
                 SaveConfText = ""
-                SaveConfText = SaveConfText + "TextBoxVoutSet=" + TextBoxVoutSet.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxMaxInStroom=" + TextBoxMaxInStroom.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxMaxStroom=" + TextBoxMaxStroom.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxMaxTemp=" + TextBoxMaxTemp.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxOnderspanning=" + TextBoxOnderspanning.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxHyst=" + TextBoxHyst.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxPowerSaveTime=" + TextBoxPowerSaveTime.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxLEDGroen=" + TextBoxLEDGroen.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxLEDGeel=" + TextBoxLEDGeel.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxCurrentthr=" + TextBoxCurrentthr.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxTrilSens=" + TextBoxTrilSens.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxSensorFilterReduction=" + TextBoxSensorFilterReduction.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxTrilInschakelvertraging=" + TextBoxTrilInschakelvertraging.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxTrilUitschakelvertraging=" + TextBoxTrilUitschakelvertraging.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxTrilBlokkeertijd=" + TextBoxTrilBlokkeertijd.Text + Chr(13) + Chr(10)
+                SaveConfText = SaveConfText + "TextBoxVoutSet=" + TextBoxVoutSet.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxMaxInStroom=" + TextBoxMaxInStroom.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxMaxStroom=" + TextBoxMaxStroom.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxMaxTemp=" + TextBoxMaxTemp.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxOnderspanning=" + TextBoxOnderspanning.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxHyst=" + TextBoxHyst.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxPowerSaveTime=" + TextBoxPowerSaveTime.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxLEDGroen=" + TextBoxLEDGroen.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxLEDGeel=" + TextBoxLEDGeel.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxCurrentthr=" + TextBoxCurrentthr.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxTrilSens=" + TextBoxTrilSens.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxSensorFilterReduction=" + TextBoxSensorFilterReduction.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxTrilInschakelvertraging=" + TextBoxTrilInschakelvertraging.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxTrilUitschakelvertraging=" + TextBoxTrilUitschakelvertraging.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxTrilBlokkeertijd=" + TextBoxTrilBlokkeertijd.Text + vbCrLf
 
-                SaveConfText = SaveConfText + "TextBoxPin1Uitschakelvertraging=" + TextBoxPin1Uitschakelvertraging.Text + Chr(13) + Chr(10)
+                SaveConfText = SaveConfText + "TextBoxPin1Uitschakelvertraging=" + TextBoxPin1Uitschakelvertraging.Text + vbCrLf
 
-                SaveConfText = SaveConfText + "TextBoxPin2Inschakeldrempel=" + TextBoxPin2Inschakeldrempel.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxPin2Hys=" + TextBoxPin2Hys.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxPin2Inschakelvertraging=" + TextBoxPin2Inschakelvertraging.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxPin2Uitschakelvertraging=" + TextBoxPin2Uitschakelvertraging.Text + Chr(13) + Chr(10)
+                SaveConfText = SaveConfText + "TextBoxPin2Inschakeldrempel=" + TextBoxPin2Inschakeldrempel.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxPin2Hys=" + TextBoxPin2Hys.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxPin2Inschakelvertraging=" + TextBoxPin2Inschakelvertraging.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxPin2Uitschakelvertraging=" + TextBoxPin2Uitschakelvertraging.Text + vbCrLf
 
-                SaveConfText = SaveConfText + "TextBoxOnOffInputVoltage=" + TextBoxOnOffInputVoltage.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxOnOffInputHys=" + TextBoxOnOffInputHys.Text + Chr(13) + Chr(10)
+                SaveConfText = SaveConfText + "TextBoxOnOffInputVoltage=" + TextBoxOnOffInputVoltage.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxOnOffInputHys=" + TextBoxOnOffInputHys.Text + vbCrLf
 
-                SaveConfText = SaveConfText + "TextBoxVProtectVoltage=" + TextBoxVProtectVoltage.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxVProtectCurrent=" + TextBoxVProtectCurrent.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxTProtectCurrent=" + TextBoxTProtectCurrent.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxTProtectTemp1=" + TextBoxTProtectTemp1.Text + Chr(13) + Chr(10)
-                SaveConfText = SaveConfText + "TextBoxTProtectTemp2=" + TextBoxTProtectTemp2.Text + Chr(13) + Chr(10)
+                SaveConfText = SaveConfText + "TextBoxVProtectVoltage=" + TextBoxVProtectVoltage.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxVProtectCurrent=" + TextBoxVProtectCurrent.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxTProtectCurrent=" + TextBoxTProtectCurrent.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxTProtectTemp1=" + TextBoxTProtectTemp1.Text + vbCrLf
+                SaveConfText = SaveConfText + "TextBoxTProtectTemp2=" + TextBoxTProtectTemp2.Text + vbCrLf
 
                 If CheckBoxIndicatorFlash.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxIndicatorFlash=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxIndicatorFlash=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxIndicatorFlash=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxIndicatorFlash=0" + vbCrLf
                 End If
                 If CheckBoxVictronBMS.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxVictronBMS=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxVictronBMS=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxVictronBMS=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxVictronBMS=0" + vbCrLf
                 End If
                 If CheckBoxVProtect.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxVProtect=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxVProtect=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxVProtect=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxVProtect=0" + vbCrLf
                 End If
                 If CheckBoxTempControl.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxTempControl=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxTempControl=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxTempControl=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxTempControl=0" + vbCrLf
                 End If
                 If CheckBoxTProtect.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxTProtect=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxTProtect=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxTProtect=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxTProtect=0" + vbCrLf
                 End If
                 If RadioButtonConverterNormalMode.Checked = True Then
-                    SaveConfText = SaveConfText + "RadioButtonConverterNormalMode=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "RadioButtonConverterNormalMode=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "RadioButtonConverterNormalMode=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "RadioButtonConverterNormalMode=0" + vbCrLf
                 End If
                 If RadioButtonConverterDualModeMaster.Checked = True Then
-                    SaveConfText = SaveConfText + "RadioButtonConverterDualModeMaster=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "RadioButtonConverterDualModeMaster=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "RadioButtonConverterDualModeMaster=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "RadioButtonConverterDualModeMaster=0" + vbCrLf
                 End If
                 If RadioButtonConverterDualModeSlave.Checked = True Then
-                    SaveConfText = SaveConfText + "RadioButtonConverterDualModeSlave=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "RadioButtonConverterDualModeSlave=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "RadioButtonConverterDualModeSlave=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "RadioButtonConverterDualModeSlave=0" + vbCrLf
                 End If
                 If CheckBoxCurrentSource.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxCurrentSource=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxCurrentSource=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxCurrentSource=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxCurrentSource=0" + vbCrLf
                 End If
                 If RadioButtonAANUITInput.Checked = True Then
-                    SaveConfText = SaveConfText + "RadioButtonAANUITInput=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "RadioButtonAANUITInput=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "RadioButtonAANUITInput=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "RadioButtonAANUITInput=0" + vbCrLf
                 End If
                 If RadioButtonAANUITTril.Checked = True Then
-                    SaveConfText = SaveConfText + "RadioButtonAANUITTril=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "RadioButtonAANUITTril=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "RadioButtonAANUITTril=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "RadioButtonAANUITTril=0" + vbCrLf
                 End If
                 If CheckBoxOnOffInputVoltage.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxOnOffInputVoltage=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxOnOffInputVoltage=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxOnOffInputVoltage=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxOnOffInputVoltage=0" + vbCrLf
                 End If
                 If CheckBoxPin1.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxPin1=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxPin1=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxPin1=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxPin1=0" + vbCrLf
                 End If
                 If CheckBoxPin2.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxPin2=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxPin2=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxPin2=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxPin2=0" + vbCrLf
                 End If
                 If CheckBoxPin2Invert.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxPin2Invert=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxPin2Invert=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxPin2Invert=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxPin2Invert=0" + vbCrLf
                 End If
                 If CheckBoxPIN1Powerdown.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxPIN1Powerdown=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxPIN1Powerdown=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxPIN1Powerdown=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxPIN1Powerdown=0" + vbCrLf
                 End If
 
                 If CheckBoxTProtect.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxTProtect=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxTProtect=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxTProtect=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxTProtect=0" + vbCrLf
                 End If
                 If CheckBoxNoise.Checked = True Then
-                    SaveConfText = SaveConfText + "CheckBoxNoise=1" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxNoise=1" + vbCrLf
                 Else
-                    SaveConfText = SaveConfText + "CheckBoxNoise=0" + Chr(13) + Chr(10)
+                    SaveConfText = SaveConfText + "CheckBoxNoise=0" + vbCrLf
                 End If
                 '-------------------------------------------------------------------------------------
                 '                   Proceed with selection of file to write
@@ -1133,7 +1133,7 @@ Partial Public Class ConfigForm
                     LastFileName = NamefromPath(SaveFileDialog1.FileName, False)
 
                     Try
-                        My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, "Converter settings" + Chr(13) + Chr(10) + Chr(13) + Chr(10) + SaveConfText, False)
+                        My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, "Converter settings" + vbCrLf + vbCrLf + SaveConfText, False)
                         Wacht(200)
                     Catch ex As Exception
                         MsgBox("File could Not be saved (you probably need To disable write protection On the folder). " & ex.Message)
@@ -1170,7 +1170,7 @@ Partial Public Class ConfigForm
                         Exit Do
                     End If
                     If Commfalsecounter > 2 Then
-                        MsgBox("Communication lost." + Chr(13) + "Monitoring is stopped." + Chr(13) + "The converter could be in powerdown mode." + Chr(13) + "If not, check the connections, reset the converter and try again.", MsgBoxStyle.Exclamation)
+                        MsgBox("Communication lost." + vbCr + "Monitoring is stopped." + vbCr + "The converter could be in powerdown mode." + vbCr + "If not, check the connections, reset the converter and try again.", MsgBoxStyle.Exclamation)
                         Connected = False
                         ToolStripStatusConnect.Visible = False
                         GroupBoxSettings.Visible = False
@@ -1205,9 +1205,9 @@ Partial Public Class ConfigForm
             If ApplicationIsClosing Then
             Else
                 If TaalIndex = 0 Then       'Dutch
-                    MsgBox("Monitoring is stopped." + Chr(13) + Chr(10) + "The application will be closed.", MsgBoxStyle.Critical)
+                    MsgBox("Monitoring is stopped." + vbCrLf + "The application will be closed.", MsgBoxStyle.Critical)
                 ElseIf TaalIndex = 1 Then   'English
-                    MsgBox("Monitoring is stopped." + Chr(13) + Chr(10) + "The application will be closed.", MsgBoxStyle.Critical)
+                    MsgBox("Monitoring is stopped." + vbCrLf + "The application will be closed.", MsgBoxStyle.Critical)
                 End If
                 Close()
             End If
