@@ -3,10 +3,6 @@ Partial Public Class ConfigForm
     Inherits System.Windows.Forms.Form
 
     Private components As System.ComponentModel.IContainer
-    ''' <summary>
-    ''' Each control below is declared WithEvents so handlers can bind with Handles clauses.
-    ''' Renaming or removing a field breaks every Handles clause that names it.
-    ''' </summary>
     Friend WithEvents StatusStrip1 As StatusStrip
     Friend WithEvents ToolStripStatusConnect As ToolStripStatusLabel
     Friend WithEvents ToolStripStatusConverterType As ToolStripStatusLabel

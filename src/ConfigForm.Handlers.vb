@@ -147,9 +147,6 @@ Partial Public Class ConfigForm
         TextBoxMaxStroom.BackColor = TextBoxMaxInStroom.BackColor
     End Sub
 
-    ''' <summary>
-    ''' This only raises the request flag; nothing else is done in this handler.
-    ''' </summary>
     Private Sub OptionsToolStripButton_Click(sender As Object, e As EventArgs) Handles OptionsToolStripButton.Click
         RequestOptions = True
     End Sub
@@ -467,9 +464,6 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(23)
     End Sub
 
-    ''' <summary>
-    ''' This only raises the save request flag; no file is written here.
-    ''' </summary>
     Private Sub SaveToolStripButton_Click(sender As Object, e As EventArgs) Handles SaveToolStripButton.Click
         RequestSaveConfiguration = True
     End Sub
@@ -816,9 +810,6 @@ Partial Public Class ConfigForm
         TextBoxHelp.Text = HelpText(91)
     End Sub
 
-    ''' <summary>
-    ''' This only raises the flag; demo mode is not left inside this handler.
-    ''' </summary>
     Private Sub ButtonExitDemoMode_Click(sender As Object, e As EventArgs) Handles ButtonExitDemoMode.Click
         ExitDemoMode = True
     End Sub

@@ -4,21 +4,12 @@ Imports System.IO.Ports
 Partial Public Class ConfigForm
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' Byte fields hold only 0 to 255 and cannot be negative. Converting a wider or negative value
-    ''' with CByte throws OverflowException instead of wrapping, so a larger quantity has to be
-    ''' split across the three bytes that follow.
-    ''' </summary>
     Public MaxStroomSetInTS As Byte
     Public stroomfactor_byte1 As Byte
     Public stroomfactor_byte2 As Byte
     Public stroomfactor_byte3 As Byte
 
 
-    ''' <summary>
-    ''' A single As clause applies to every name in the list, so all five of these are Byte, not
-    ''' only the last.
-    ''' </summary>
     Public ISMONcorr1, ISMONcorr2, ISMONcorr3, ISMONcorr4, ISMONcorr5 As Byte
 
 
@@ -26,25 +17,14 @@ Partial Public Class ConfigForm
 
     Public NumModelVar As Byte
 
-    ''' <summary>
-    ''' This string is Nothing until first assigned, not an empty string, so checks on it must
-    ''' handle Nothing.
-    ''' </summary>
     Public LastFileName As String
     Public SaveConfText As String
-    ''' <summary>
-    ''' These four Byte fields, like the other Byte fields here, cannot represent a negative value;
-    ''' an offset below zero needs a different encoding before it is stored.
-    ''' </summary>
     Public NulcorrectieIN1 As Byte
     Public NulcorrectieIN2 As Byte
     Public NulcorrectieUIT1 As Byte
     Public NulcorrectieUIT2 As Byte
 
 
-    ''' <summary>
-    ''' As with the list above, all four names are Double and start at 0.0.
-    ''' </summary>
     Public VinCorrectie, VoutCorrectie, IinCorrectie, IoutCorrectie As Double 'dit zijn slecs indicaties bij het opbouwen van het scherm
 
 
@@ -52,17 +32,10 @@ Partial Public Class ConfigForm
     Public SoftwareversieNummer As Integer
     Public softwareversie As String
 
-    ''' <summary>
-    ''' The array is Nothing until assigned, so indexing it earlier throws NullReferenceException.
-    ''' An index past its length throws IndexOutOfRangeException.
-    ''' </summary>
     Public HelpText As String()
 
     Public ConnectMode As String = ""
     Public StroomFout As Boolean = False
-    ''' <summary>
-    ''' These are declared without As, so they are Object fields holding Boolean values.
-    ''' </summary>
     Public LabelWarningActive = False
     Public LabelWarningActiveFlash = False
     Public OnOffInputVoltageEnabled As Boolean = False
@@ -142,8 +115,6 @@ Partial Public Class ConfigForm
     ''' sets up the help panel, and starts the start-up timer.
     ''' </summary>
     Private Sub ConfigForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' ReDim gives upper bounds, so Recbuf has 8193 elements (0 to 8192) and SendBuf has 1025
-        ' (0 to 1024). Any previous contents are discarded.
         ReDim Recbuf(8192)
         ReDim SendBuf(1024)
         Try
@@ -173,8 +144,6 @@ Partial Public Class ConfigForm
 
         ' Falls back to 1 when the "ComPoort/ComPoortKey" value has never been saved.
         ComPoort = GetSetting(Application.ProductName, "ComPoort", "ComPoortKey", 1)
-        ' Val reads leading digits and gives 0 for text that does not start with a number. For
-        ' example, "19200" gives 19200, "9600x" gives 9600 and "abc" gives 0.
         BaudRateValueDefault = Val(GetSetting(Application.ProductName, "ComPoort", "BaudRate", "9600"))
 
         ' The working baud rate starts from the saved default and can be changed later without
