@@ -897,18 +897,7 @@ Partial Public Class ConfigForm
                     End If
                 End If
                 '---------------------------------------------------------------------------------
-                If ExitLoop = True Then
-                    TriesLeft = TriesLeft - 1
-                    If TriesLeft = 0 Then
-                        BlockClose = False
-                        Me.Cursor = Cursors.Default
-                        MsgBox("Settings could not be programmed correctly (error index " & Format(I, "") & ")." + vbCr + "Reset the converter and try again.", MsgBoxStyle.Exclamation)
-                        Exit Do
-                    Else
-                        If SerPort.IsOpen() Then SerPort.Close()
-                        ExitLoop = False
-                    End If
-                Else
+                If ExitLoop = False Then
                     '---------------------------------------------------------------------------------
                     I = I + 1
                     testv = CommS(2, 0, 300, "þ9")
@@ -929,16 +918,17 @@ Partial Public Class ConfigForm
                         BlockClose = False
                         Me.Cursor = Cursors.Default
                         Exit Do
-                    Else
-                        If SerPort.IsOpen() Then SerPort.Close()
-                        TriesLeft = TriesLeft - 1
-                        If TriesLeft = 0 Then
-                            BlockClose = False
-                            Me.Cursor = Cursors.Default
-                            MsgBox("Settings could not be programmed correctly (error index " & Format(I, "") & ")." + vbCr + "Reset the converter and try again.", MsgBoxStyle.Exclamation)
-                            Exit Do
-                        End If
                     End If
+                End If
+                TriesLeft = TriesLeft - 1
+                If TriesLeft = 0 Then
+                    BlockClose = False
+                    Me.Cursor = Cursors.Default
+                    MsgBox("Settings could not be programmed correctly (error index " & Format(I, "") & ")." + vbCr + "Reset the converter and try again.", MsgBoxStyle.Exclamation)
+                    Exit Do
+                Else
+                    If SerPort.IsOpen() Then SerPort.Close()
+                    ExitLoop = False
                 End If
                 Loop
             End If
